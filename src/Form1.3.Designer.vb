@@ -1,0 +1,7 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents numICP2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numICP4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numICP3 As System.Windows.Forms.NumericUpDown
+End Class

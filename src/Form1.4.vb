@@ -1,0 +1,90 @@
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+
+    Public rData() As RegData
+
+#Region "Update GUI "
+
+
+#Region "Write New Data To 20 (0x14) then reload"
+
+    Private Sub numICP2_ValueChanged(sender As System.Object, e As System.EventArgs)
+        Dim chars As Char()
+        Dim strByte As String = CONVHEXTOBIN(Hex(numICP2.Value))
+        chars = strByte.ToCharArray
+
+        ' Characters 4 to 7 fill bits 7 to 4 of register 20. numICP3 fills bits 3 to 0 of the same
+        ' register.
+        mdata.dReg14(7) = Val(chars(4))
+        mdata.dReg14(6) = Val(chars(5))
+        mdata.dReg14(5) = Val(chars(6))
+        mdata.dReg14(4) = Val(chars(7))
+        ' The whole byte is written from mdata.dReg14, so the other nibble keeps its cached value.
+        Write(20, BinaryToHex(mdata.dReg14))
+
+    End Sub
+
+    Private Sub numICP3_ValueChanged(sender As System.Object, e As System.EventArgs)
+        Dim chars As Char()
+        Dim strByte As String = CONVHEXTOBIN(Hex(numICP3.Value))
+        chars = strByte.ToCharArray
+
+        mdata.dReg14(3) = Val(chars(4))
+        mdata.dReg14(2) = Val(chars(5))
+        mdata.dReg14(1) = Val(chars(6))
+        mdata.dReg14(0) = Val(chars(7))
+        Write(20, BinaryToHex(mdata.dReg14))
+
+    End Sub
+
+    Private Sub numICP4_ValueChanged(sender As System.Object, e As System.EventArgs)
+        Dim chars As Char()
+        Dim strByte As String = CONVHEXTOBIN(Hex(numICP4.Value))
+        chars = strByte.ToCharArray
+
+        ' Only bits 3 to 0 of register 6 change here. Bits 7 to 4 are rewritten from mdata.dReg06.
+        mdata.dReg06(3) = Val(chars(4))
+        mdata.dReg06(2) = Val(chars(5))
+        mdata.dReg06(1) = Val(chars(6))
+        mdata.dReg06(0) = Val(chars(7))
+        Write(6, BinaryToHex(mdata.dReg06))
+
+    End Sub
+
+#End Region
+
+#End Region
+
+#Region "Read and load registers 0 to 27"
+    Private Sub btnReadAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadAll.Click, btnRealAllToolStripMenuItem.Click
+        Dim chars As Char()
+        Dim strByte As String
+        Dim bA As Byte = CByte(0)
+        int = 0
+        ' Runs for int 0 through 28, so rData needs at least 29 entries. Each pass reads one
+        ' register address.
+        Do
+            bA = CByte(int)
+            rc = ReadFromDevice(760, bA, data, 0, 110)
+            strByte = CONVHEXTOBIN(Hex(data))
+            chars = strByte.ToCharArray
+            ' Character 7 of the string becomes bit0 and character 0 becomes bit7.
+            rData(int).bit0 = Val(chars(7))
+            rData(int).bit1 = Val(chars(6))
+            rData(int).bit2 = Val(chars(5))
+            rData(int).bit3 = Val(chars(4))
+            rData(int).bit4 = Val(chars(3))
+            rData(int).bit5 = Val(chars(2))
+            rData(int).bit6 = Val(chars(1))
+            rData(int).bit7 = Val(chars(0))
+            '' Display the values
+            UpdateGUI()
+            int = int + 1
+        Loop Until int > 28
+        LoadRegistersToGrid1()
+    End Sub
+
+#End Region
+
+End Class

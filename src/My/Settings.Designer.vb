@@ -1,0 +1,68 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My
+    
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "8.0.0.0"),  _
+     Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+    Partial Friend NotInheritable Class MySettings
+        Inherits Global.System.Configuration.ApplicationSettingsBase
+        
+        Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()),MySettings)
+        
+#Region "My.Settings Auto-Save Functionality"
+#If _MyType = "WindowsForms" Then
+    Private Shared addedHandler As Boolean
+
+    Private Shared addedHandlerLockObject As New Object
+
+    <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+    Private Shared Sub AutoSaveSettings(ByVal sender As Global.System.Object, ByVal e As Global.System.EventArgs)
+        If My.Application.SaveMySettingsOnExit Then
+            My.Settings.Save()
+        End If
+    End Sub
+#End If
+#End Region
+        
+        Public Shared ReadOnly Property [Default]() As MySettings
+            Get
+                
+#If _MyType = "WindowsForms" Then
+               If Not addedHandler Then
+                    SyncLock addedHandlerLockObject
+                        If Not addedHandler Then
+                            AddHandler My.Application.Shutdown, AddressOf AutoSaveSettings
+                            addedHandler = True
+                        End If
+                    End SyncLock
+                End If
+#End If
+                Return defaultInstance
+            End Get
+        End Property
+    End Class
+End Namespace
+
+Module Module1
+
+    'USB Functions' Public Declarations
+    '--------------------------------
+    Public Declare Function WriteToDevice Lib "usblptio.dll" Alias "DllWriteToDevice" (ByVal wPort As Int32, ByVal uAddr As Byte, ByVal uData As Byte, ByVal uInterface As Byte, ByVal Id As Byte) As Byte
+    Public Declare Function ReadFromDevice Lib "usblptio.dll" Alias "DllReadFromDevice" (ByVal wPort As Integer, ByVal uAddr As Byte, ByRef uData As Byte, ByVal uInterface As Byte, ByVal Id As Byte) As Byte
+    Public Declare Function USBDeviceDetect Lib "usblptio.dll" Alias "DllUSBDeviceDetect" (ByVal Config As Byte) As Byte
+    Public Declare Function USBCloseDevice Lib "usblptio.dll" Alias "DllUSBCloseDevice" () As Byte
+
+    'Utility Functions
+    Public Declare Function GetRegVoltage Lib "usblptio.dll" Alias "DllUSBSendCmd_GetRegVoltage" (ByVal switch As Byte) As Byte
+
+    Public Declare Function SetRegVoltage Lib "usblptio.dll" Alias "DllUSBSendCmd_SetRegVoltage" (ByVal switch As Byte) As Byte
+
+    Public Declare Function WriteToPortA Lib "usblptio.dll" Alias "DllUSBSendCmd_WriteToPortA" (ByVal data As Byte) As Byte
+
+    Public Declare Function WriteToPortB Lib "usblptio.dll" Alias "DllUSBSendCmd_WriteToPortB" (ByVal data As Byte) As Byte
+
+    Public Declare Function WriteToPortBConfig Lib "usblptio.dll" Alias "DllUSBSendCmd_WriteToPortBconfig" (ByVal data As Byte) As Byte
+
+End Module
