@@ -21,57 +21,57 @@ Partial Public Class Form1
                 ' clears its partner, so the pair always shows the current bit.
                 If rData(0).bit7 = 1 Then
                     rd_I2C.Checked = True
-                    dReg00(7) = 1
+                    mdata.dReg00(7) = 1
                 Else
                     rd_Gen.Checked = True
-                    dReg00(7) = 0
+                    mdata.dReg00(7) = 0
                 End If
                 If rData(0).bit6 = 1 Then
                     rd_GenLock.Checked = True
-                    dReg00(6) = 1
+                    mdata.dReg00(6) = 1
                 Else
                     rd_FreeRun1.Checked = True
-                    dReg00(6) = 0
+                    mdata.dReg00(6) = 0
                 End If
                 If rData(0).bit5 = 1 Then
                     rd_I2CRef.Checked = True
-                    dReg00(5) = 1
+                    mdata.dReg00(5) = 1
                 Else
                     rd_Ref_Sel.Checked = True
-                    dReg00(5) = 0
+                    mdata.dReg00(5) = 0
                 End If
                 If rData(0).bit4 = 1 Then
                     rd_RefB.Checked = True
-                    dReg00(4) = 1
+                    mdata.dReg00(4) = 1
                 Else
                     rd_RefA.Checked = True
-                    dReg00(4) = 0
+                    mdata.dReg00(4) = 0
                 End If
                 If rData(0).bit3 = 1 Then
                     rd_ShortFly.Checked = True
-                    dReg00(3) = 1
+                    mdata.dReg00(3) = 1
                 Else
                     rd_FreeRun2.Checked = True
-                    dReg00(3) = 0
+                    mdata.dReg00(3) = 0
                 End If
                 ' Every string passed to BinaryToHex1 is padded with leading "0" characters to
                 ' eight characters. A 3-bit field gets five zeros, and a 4-bit field gets four.
                 C = "00000" & rdata(0).bit2 & rData(0).bit1 & rData(0).bit0
                 txt_HSync.Text = BinaryToHex1(C)
-                dReg00(2) = rData(0).bit2
-                dReg00(1) = rData(0).bit1
-                dReg00(0) = rData(0).bit0
+                mdata.dReg00(2) = rData(0).bit2
+                mdata.dReg00(1) = rData(0).bit1
+                mdata.dReg00(0) = rData(0).bit0
 
             Case Is = 1 'Register 1
                 ' Bits 7 to 3 form the lock field. Bits 2 to 0 below only set the status lights
                 ' and are not copied into dReg01.
                 D = "000" & rData(1).bit7 & rData(1).bit6 & rData(1).bit5 & rData(1).bit4 & rData(1).bit3
                 txt_Lock.Text = BinaryToHex1(D)
-                dReg01(7) = rData(1).bit7
-                dReg01(6) = rData(1).bit6
-                dReg01(5) = rData(1).bit5
-                dReg01(4) = rData(1).bit4
-                dReg01(3) = rData(1).bit3
+                mdata.dReg01(7) = rData(1).bit7
+                mdata.dReg01(6) = rData(1).bit6
+                mdata.dReg01(5) = rData(1).bit5
+                mdata.dReg01(4) = rData(1).bit4
+                mdata.dReg01(3) = rData(1).bit3
                 ' A set bit shows green and a clear bit shows red.
                 If rData(1).bit2 = 1 Then
                     rec_GEN.FillColor = Color.Green
@@ -90,66 +90,66 @@ Partial Public Class Form1
             Case Is = 2 'Register 2
                 If rData(2).bit5 = 1 Then
                     rd_Init.Checked = True
-                    dReg02(5) = 1
+                    mdata.dReg02(5) = 1
                 Else
                     rd_Ref_IP.Checked = True
-                    dReg02(5) = 0
+                    mdata.dReg02(5) = 0
                 End If
                 If rData(2).bit4 = 1 Then
                     rd_27Clock.Checked = True
-                    dReg02(4) = 1
+                    mdata.dReg02(4) = 1
                 Else
                     rd_HSync.Checked = True
-                    dReg02(4) = 0
+                    mdata.dReg02(4) = 0
                 End If
                 If rData(2).bit3 = 1 Then
                     ' These buttons show the bit value as their caption, "1" or "0".
                     btnHSyncA.Text = 1
-                    dReg02(3) = 1
+                    mdata.dReg02(3) = 1
                 Else
                     btnHSyncA.Text = 0
-                    dReg02(3) = 0
+                    mdata.dReg02(3) = 0
                 End If
                 If rData(2).bit2 = 1 Then
                     btnVSyncA.Text = 1
-                    dReg02(2) = 1
+                    mdata.dReg02(2) = 1
                 Else
                     btnVSyncA.Text = 0
-                    dReg02(2) = 0
+                    mdata.dReg02(2) = 0
                 End If
                 If rData(2).bit1 = 1 Then
                     btnHSync.Text = 1
-                    dReg02(1) = 1
+                    mdata.dReg02(1) = 1
                 Else
                     btnHSync.Text = 0
-                    dReg02(1) = 0
+                    mdata.dReg02(1) = 0
                 End If
                 If rData(2).bit0 = 1 Then
                     btnVSyncB.Text = 1
-                    dReg02(0) = 1
+                    mdata.dReg02(0) = 1
                 Else
                     btnVSyncB.Text = 0
-                    dReg02(0) = 0
+                    mdata.dReg02(0) = 0
                 End If
 
             Case Is = 3 'Register 3
                 E = "000000" & rData(3).bit1 & rData(3).bit0
                 txt_Divide.Text = BinaryToHex1(E)
-                dReg03(1) = rData(3).bit1
-                dReg03(0) = rData(3).bit0
+                mdata.dReg03(1) = rData(3).bit1
+                mdata.dReg03(0) = rData(3).bit0
 
             Case Is = 5 'Register 4,5
                 ' The low byte of the feedback count comes from register 4, bit 7 first.
                 F = rData(4).bit7 & rData(4).bit6 & rData(4).bit5 & rData(4).bit4 & rData(4).bit3 & rData(4).bit2 & rData(4).bit1 & rData(4).bit0
                 A = BinaryToHex1(F)
-                dReg04(7) = rData(4).bit7
-                dReg04(6) = rData(4).bit6
-                dReg04(5) = rData(4).bit5
-                dReg04(4) = rData(4).bit4
-                dReg04(3) = rData(4).bit3
-                dReg04(2) = rData(4).bit2
-                dReg04(1) = rData(4).bit1
-                dReg04(0) = rData(4).bit0
+                mdata.dReg04(7) = rData(4).bit7
+                mdata.dReg04(6) = rData(4).bit6
+                mdata.dReg04(5) = rData(4).bit5
+                mdata.dReg04(4) = rData(4).bit4
+                mdata.dReg04(3) = rData(4).bit3
+                mdata.dReg04(2) = rData(4).bit2
+                mdata.dReg04(1) = rData(4).bit1
+                mdata.dReg04(0) = rData(4).bit0
                 ' The upper five bits of the count come from bits 4 to 0 of register 5.
                 F = "000" & rdata(5).bit4 & rData(5).bit3 & rData(5).bit2 & rData(5).bit1 & rData(5).bit0
                 B = BinaryToHex1(F)
@@ -157,68 +157,68 @@ Partial Public Class Form1
                 ' bits 00001 with low byte 00000101 give 1 * 256 + 5 = 261. CDbl must be able to
                 ' parse the strings returned by BinaryToHex1.
                 txt_Feedback.Text = CDbl(B) * 256 + CDbl(A)
-                dReg05(4) = rData(5).bit4
-                dReg05(3) = rData(5).bit3
-                dReg05(2) = rData(5).bit2
-                dReg05(1) = rData(5).bit1
-                dReg05(0) = rData(5).bit0
+                mdata.dReg05(4) = rData(5).bit4
+                mdata.dReg05(3) = rData(5).bit3
+                mdata.dReg05(2) = rData(5).bit2
+                mdata.dReg05(1) = rData(5).bit1
+                mdata.dReg05(0) = rData(5).bit0
 
             Case Is = 6 'Register 6 
                 G = "0000" & rData(6).bit3 & rData(6).bit2 & rData(6).bit1 & rData(6).bit0
                 numICP4.Text = BinaryToHex1(G)
-                dReg06(3) = rData(6).bit3
-                dReg06(2) = rData(6).bit2
-                dReg06(1) = rData(6).bit1
-                dReg06(0) = rData(6).bit0
+                mdata.dReg06(3) = rData(6).bit3
+                mdata.dReg06(2) = rData(6).bit2
+                mdata.dReg06(1) = rData(6).bit1
+                mdata.dReg06(0) = rData(6).bit0
 
             Case Is = 8 'Register 8
                 If rData(8).bit5 = 1 Then
                     rd_DIS.Checked = True
-                    dReg08(5) = 1
+                    mdata.dReg08(5) = 1
                 Else
                     rd_EN.Checked = True
-                    dReg08(5) = 0
+                    mdata.dReg08(5) = 0
                 End If
                 If rData(8).bit4 = 1 Then
                     rd_Disabled.Checked = True
-                    dReg08(4) = 1
+                    mdata.dReg08(4) = 1
                 Else
                     rd_Enabled.Checked = True
-                    dReg08(4) = 0
+                    mdata.dReg08(4) = 0
                 End If
                 ' H is a two-character string such as "01", not a number. CDbl("01") is 1, which
                 ' is why it is compared with 11, 10, 1 and 0.
                 H = rData(8).bit3 & rData(8).bit2
                 If CDbl(H) = CDbl(11) Then
                     rd_148A.Checked = True
-                    dReg08(3) = 1
-                    dReg08(2) = 1
+                    mdata.dReg08(3) = 1
+                    mdata.dReg08(2) = 1
                 ElseIf CDbl(H) = CDbl(10) Then
                     rd_148.Checked = True
-                    dReg08(3) = 1
-                    dReg08(2) = 0
+                    mdata.dReg08(3) = 1
+                    mdata.dReg08(2) = 0
                 ElseIf CDbl(H) = CDbl(1) Then
                     rd_7425A.Checked = True
-                    dReg08(3) = 0
-                    dReg08(2) = 1
+                    mdata.dReg08(3) = 0
+                    mdata.dReg08(2) = 1
                 ElseIf CDbl(H) = CDbl(0) Then
                     rd_7425.Checked = True
-                    dReg08(3) = 0
-                    dReg08(2) = 0
+                    mdata.dReg08(3) = 0
+                    mdata.dReg08(2) = 0
                 End If
                 If rData(8).bit1 = 1 Then
                     rd_Disabled2.Checked = True
-                    dReg08(1) = 1
+                    mdata.dReg08(1) = 1
                 Else
                     rd_Enabled2.Checked = True
-                    dReg08(1) = 0
+                    mdata.dReg08(1) = 0
                 End If
                 If rData(8).bit0 = 1 Then
                     rd_675.Checked = True
-                    dReg08(0) = 1
+                    mdata.dReg08(0) = 1
                 Else
                     rd_27.Checked = True
-                    dReg08(0) = 0
+                    mdata.dReg08(0) = 0
                 End If
 
             ' Bits 7 to 5 of register 10 are single flags. Bits 4 to 0 of register 10 form the
@@ -226,163 +226,163 @@ Partial Public Class Form1
             Case Is = 10 'Register A,9
                 If rData(10).bit7 = 1 Then
                     btnDisTOF.Text = 1
-                    dReg0A(7) = 1
+                    mdata.dReg0A(7) = 1
                 Else
                     btnDisTOF.Text = 0
-                    dReg0A(7) = 0
+                    mdata.dReg0A(7) = 0
                 End If
                 If rData(10).bit6 = 1 Then
                     btnPulse.Text = 1
-                    dReg0A(6) = 1
+                    mdata.dReg0A(6) = 1
                 Else
                     btnPulse.Text = 0
-                    dReg0A(6) = 0
+                    mdata.dReg0A(6) = 0
                 End If
                 If rData(10).bit5 = 1 Then
                     btnInit.Text = 1
-                    dReg0A(5) = 1
+                    mdata.dReg0A(5) = 1
                 Else
                     btnInit.Text = 0
-                    dReg0A(5) = 0
+                    mdata.dReg0A(5) = 0
                 End If
                 ' The low byte of the count reset value comes from register 9.
                 I = rData(9).bit7 & rData(9).bit6 & rData(9).bit5 & rData(9).bit4 & rData(9).bit3 & rData(9).bit2 & rData(9).bit1 & rData(9).bit0
                 A = BinaryToHex1(I)
-                dReg04(7) = rData(4).bit7
-                dReg04(6) = rData(4).bit6
-                dReg04(5) = rData(4).bit5
-                dReg04(4) = rData(4).bit4
-                dReg04(3) = rData(4).bit3
-                dReg04(2) = rData(4).bit2
-                dReg04(1) = rData(4).bit1
-                dReg04(0) = rData(4).bit0
+                mdata.dReg04(7) = rData(4).bit7
+                mdata.dReg04(6) = rData(4).bit6
+                mdata.dReg04(5) = rData(4).bit5
+                mdata.dReg04(4) = rData(4).bit4
+                mdata.dReg04(3) = rData(4).bit3
+                mdata.dReg04(2) = rData(4).bit2
+                mdata.dReg04(1) = rData(4).bit1
+                mdata.dReg04(0) = rData(4).bit0
                 I = "000" & rdata(10).bit4 & rData(10).bit3 & rData(10).bit2 & rData(10).bit1 & rData(10).bit0
                 B = BinaryToHex1(I)
                 ' This uses the same 13-bit weighting as the feedback count: high part * 256 + low
                 ' byte.
                 txt_CountReset.Text = CDbl(B) * 256 + CDbl(A)
-                dReg05(4) = rData(5).bit4
-                dReg05(3) = rData(5).bit3
-                dReg05(2) = rData(5).bit2
-                dReg05(1) = rData(5).bit1
-                dReg05(0) = rData(5).bit0
+                mdata.dReg05(4) = rData(5).bit4
+                mdata.dReg05(3) = rData(5).bit3
+                mdata.dReg05(2) = rData(5).bit2
+                mdata.dReg05(1) = rData(5).bit1
+                mdata.dReg05(0) = rData(5).bit0
 
             Case Is = 12 'Register B,C
                 ' Bit 5 of register 12 selects the HD or SD clock. Only bits 4 to 0 of register 12
                 ' feed into the pixel count.
                 If rData(12).bit5 = 1 Then
                     rd_HDClock.Checked = True
-                    dReg0C(5) = 1
+                    mdata.dReg0C(5) = 1
                 Else
                     rd_SDClock.Checked = True
-                    dReg0C(5) = 0
+                    mdata.dReg0C(5) = 0
                 End If
                 J = rData(11).bit7 & rData(11).bit6 & rData(11).bit5 & rData(11).bit4 & rData(11).bit3 & rData(11).bit2 & rData(11).bit1 & rData(11).bit0
                 A = BinaryToHex1(J)
-                dReg0B(7) = rData(11).bit7
-                dReg0B(6) = rData(11).bit6
-                dReg0B(5) = rData(11).bit5
-                dReg0B(4) = rData(11).bit4
-                dReg0B(3) = rData(11).bit3
-                dReg0B(2) = rData(11).bit2
-                dReg0B(1) = rData(11).bit1
-                dReg0B(0) = rData(11).bit0
+                mdata.dReg0B(7) = rData(11).bit7
+                mdata.dReg0B(6) = rData(11).bit6
+                mdata.dReg0B(5) = rData(11).bit5
+                mdata.dReg0B(4) = rData(11).bit4
+                mdata.dReg0B(3) = rData(11).bit3
+                mdata.dReg0B(2) = rData(11).bit2
+                mdata.dReg0B(1) = rData(11).bit1
+                mdata.dReg0B(0) = rData(11).bit0
                 ' The pixel count is (register 12 bits 4 to 0) * 256 + register 11.
                 J = "000" & rdata(12).bit4 & rData(12).bit3 & rData(12).bit2 & rData(12).bit1 & rData(12).bit0
                 B = BinaryToHex1(J)
                 txt_Pixel.Text = CDbl(B) * 256 + CDbl(A)
-                dReg0C(4) = rData(12).bit4
-                dReg0C(3) = rData(12).bit3
-                dReg0C(2) = rData(12).bit2
-                dReg0C(1) = rData(12).bit1
-                dReg0C(0) = rData(12).bit0
+                mdata.dReg0C(4) = rData(12).bit4
+                mdata.dReg0C(3) = rData(12).bit3
+                mdata.dReg0C(2) = rData(12).bit2
+                mdata.dReg0C(1) = rData(12).bit1
+                mdata.dReg0C(0) = rData(12).bit0
 
             Case Is = 14 'Register D,E
                 K = rData(13).bit7 & rData(13).bit6 & rData(13).bit5 & rData(13).bit4 & rData(13).bit3 & rData(13).bit2 & rData(13).bit1 & rData(13).bit0
                 A = BinaryToHex1(K)
-                dReg0D(7) = rData(13).bit7
-                dReg0D(6) = rData(13).bit6
-                dReg0D(5) = rData(13).bit5
-                dReg0D(4) = rData(13).bit4
-                dReg0D(3) = rData(13).bit3
-                dReg0D(2) = rData(13).bit2
-                dReg0D(1) = rData(13).bit1
-                dReg0D(0) = rData(13).bit0
+                mdata.dReg0D(7) = rData(13).bit7
+                mdata.dReg0D(6) = rData(13).bit6
+                mdata.dReg0D(5) = rData(13).bit5
+                mdata.dReg0D(4) = rData(13).bit4
+                mdata.dReg0D(3) = rData(13).bit3
+                mdata.dReg0D(2) = rData(13).bit2
+                mdata.dReg0D(1) = rData(13).bit1
+                mdata.dReg0D(0) = rData(13).bit0
                 ' Only the lower four bits of register 14 are used, so the line count spans 12
                 ' bits, with register 13 as the low byte.
                 K = "0000" & rData(14).bit3 & rData(14).bit2 & rData(14).bit1 & rData(14).bit0
                 B = BinaryToHex1(K)
                 txt_Lines.Text = CDbl(B) * 256 + CDbl(A)
-                dReg0E(3) = rData(14).bit3
-                dReg0E(2) = rData(14).bit2
-                dReg0E(1) = rData(14).bit1
-                dReg0E(0) = rData(14).bit0
+                mdata.dReg0E(3) = rData(14).bit3
+                mdata.dReg0E(2) = rData(14).bit2
+                mdata.dReg0E(1) = rData(14).bit1
+                mdata.dReg0E(0) = rData(14).bit0
 
             Case Is = 16 'Register 10,F
                 L = rData(15).bit7 & rData(15).bit6 & rData(15).bit5 & rData(15).bit4 & rData(15).bit3 & rData(15).bit2 & rData(15).bit1 & rData(15).bit0
                 A = BinaryToHex1(L)
-                dReg0F(7) = rData(15).bit7
-                dReg0F(6) = rData(15).bit6
-                dReg0F(5) = rData(15).bit5
-                dReg0F(4) = rData(15).bit4
-                dReg0F(3) = rData(15).bit3
-                dReg0F(2) = rData(15).bit2
-                dReg0F(1) = rData(15).bit1
-                dReg0F(0) = rData(15).bit0
+                mdata.dReg0F(7) = rData(15).bit7
+                mdata.dReg0F(6) = rData(15).bit6
+                mdata.dReg0F(5) = rData(15).bit5
+                mdata.dReg0F(4) = rData(15).bit4
+                mdata.dReg0F(3) = rData(15).bit3
+                mdata.dReg0F(2) = rData(15).bit2
+                mdata.dReg0F(1) = rData(15).bit1
+                mdata.dReg0F(0) = rData(15).bit0
                 ' The input line count is (register 16 bits 3 to 0) * 256 + register 15.
                 L = "0000" & rdata(16).bit3 & rData(16).bit2 & rData(16).bit1 & rData(16).bit0
                 B = BinaryToHex1(L)
                 txt_InputLines.Text = CDbl(B) * 256 + CDbl(A)
-                dReg10(3) = rData(16).bit3
-                dReg10(2) = rData(16).bit2
-                dReg10(1) = rData(16).bit1
-                dReg10(0) = rData(16).bit0
+                mdata.dReg10(3) = rData(16).bit3
+                mdata.dReg10(2) = rData(16).bit2
+                mdata.dReg10(1) = rData(16).bit1
+                mdata.dReg10(0) = rData(16).bit0
 
             Case Is = 18 'Register 12,11
                 M = rData(17).bit7 & rData(17).bit6 & rData(17).bit5 & rData(17).bit4 & rData(17).bit3 & rData(17).bit2 & rData(17).bit1 & rData(17).bit0
                 A = BinaryToHex1(M)
-                dReg11(7) = rData(17).bit7
-                dReg11(6) = rData(17).bit6
-                dReg11(5) = rData(17).bit5
-                dReg11(4) = rData(17).bit4
-                dReg11(3) = rData(17).bit3
-                dReg11(2) = rData(17).bit2
-                dReg11(1) = rData(17).bit1
-                dReg11(0) = rData(17).bit0
+                mdata.dReg11(7) = rData(17).bit7
+                mdata.dReg11(6) = rData(17).bit6
+                mdata.dReg11(5) = rData(17).bit5
+                mdata.dReg11(4) = rData(17).bit4
+                mdata.dReg11(3) = rData(17).bit3
+                mdata.dReg11(2) = rData(17).bit2
+                mdata.dReg11(1) = rData(17).bit1
+                mdata.dReg11(0) = rData(17).bit0
                 ' The top-of-frame offset is (register 18 bits 3 to 0) * 256 + register 17.
                 M = "0000" & rdata(18).bit3 & rData(18).bit2 & rData(18).bit1 & rData(18).bit0
                 B = BinaryToHex1(M)
                 txt_TOFOffset.Text = CDbl(B) * 256 + CDbl(A)
-                dReg12(3) = rData(18).bit3
-                dReg12(2) = rData(18).bit2
-                dReg12(1) = rData(18).bit1
-                dReg12(0) = rData(18).bit0
+                mdata.dReg12(3) = rData(18).bit3
+                mdata.dReg12(2) = rData(18).bit2
+                mdata.dReg12(1) = rData(18).bit1
+                mdata.dReg12(0) = rData(18).bit0
 
             Case Is = 19 'Register 13
                 ' This charge-pump field is five bits wide, bits 4 to 0 of register 19.
                 N = "000" & rData(19).bit4 & rData(19).bit3 & rData(19).bit2 & rData(19).bit1 & rData(19).bit0
                 numICP1.Text = BinaryToHex1(N)
-                dReg13(4) = rData(19).bit4
-                dReg13(3) = rData(19).bit3
-                dReg13(2) = rData(19).bit2
-                dReg13(1) = rData(19).bit1
-                dReg13(0) = rData(19).bit0
+                mdata.dReg13(4) = rData(19).bit4
+                mdata.dReg13(3) = rData(19).bit3
+                mdata.dReg13(2) = rData(19).bit2
+                mdata.dReg13(1) = rData(19).bit1
+                mdata.dReg13(0) = rData(19).bit0
 
             Case Is = 20 'Register 14
                 ' Register 20 holds two 4-bit charge-pump fields. The upper nibble goes to numICP2
                 ' and the lower nibble to numICP3.
                 O = "0000" & rData(20).bit7 & rData(20).bit6 & rData(20).bit5 & rData(20).bit4
                 numICP2.Text = BinaryToHex1(O)
-                dReg14(7) = rData(20).bit7
-                dReg14(6) = rData(20).bit6
-                dReg14(5) = rData(20).bit5
-                dReg14(4) = rData(20).bit4
+                mdata.dReg14(7) = rData(20).bit7
+                mdata.dReg14(6) = rData(20).bit6
+                mdata.dReg14(5) = rData(20).bit5
+                mdata.dReg14(4) = rData(20).bit4
                 O = "0000" & rData(20).bit3 & rData(20).bit2 & rData(20).bit1 & rData(20).bit0
                 numICP3.Text = BinaryToHex1(O)
-                dReg14(3) = rData(20).bit3
-                dReg14(2) = rData(20).bit2
-                dReg14(1) = rData(20).bit1
-                dReg14(0) = rData(20).bit0
+                mdata.dReg14(3) = rData(20).bit3
+                mdata.dReg14(2) = rData(20).bit2
+                mdata.dReg14(1) = rData(20).bit1
+                mdata.dReg14(0) = rData(20).bit0
 
 
         End Select

@@ -2,7 +2,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
     Public data As Byte
     Public rc As Byte
-    Dim mdata As Data
+    Dim mdata As New Data
     ''' <summary>
     ''' Return codes from the adapter routines, &amp;H84 to &amp;H88 (132 to 136). They fit in the
     ''' Byte field rc that StatusInfo compares against.
@@ -203,7 +203,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' USB detection routine, any error will be indicated and the message will be: USB I/O Error
         rc = USBDeviceDetect(0)
         ' Only 1 counts as a detected adapter; any other return, including 0, reports an I/O

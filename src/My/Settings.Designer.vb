@@ -43,6 +43,19 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.LMH1982_New.My.MySettings
+            Get
+                Return Global.LMH1982_New.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
 
 Module Module1
