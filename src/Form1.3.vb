@@ -446,7 +446,7 @@ Partial Public Class Form1
     ''' Changing the ICP value writes register 19 at once, without waiting for Write All. The same
     ''' dReg13 array is also resent by WriteAll, so a later Write All keeps this setting.
     ''' </summary>
-    Private Sub numICP1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numICP1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numICP1.ValueChanged
         Dim a As String
         Dim ch As Char()
         a = CONVHEXTOBIN(Hex(numICP1.Value))

@@ -9,7 +9,7 @@ Partial Public Class Form1
 
 #Region "Write New Data To 20 (0x14) then reload"
 
-    Private Sub numICP2_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub numICP2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP2.ValueChanged
         Dim chars As Char()
         Dim strByte As String = CONVHEXTOBIN(Hex(numICP2.Value))
         chars = strByte.ToCharArray
@@ -25,7 +25,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub numICP3_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub numICP3_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP3.ValueChanged
         Dim chars As Char()
         Dim strByte As String = CONVHEXTOBIN(Hex(numICP3.Value))
         chars = strByte.ToCharArray
@@ -38,7 +38,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub numICP4_ValueChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub numICP4_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP4.ValueChanged
         Dim chars As Char()
         Dim strByte As String = CONVHEXTOBIN(Hex(numICP4.Value))
         chars = strByte.ToCharArray

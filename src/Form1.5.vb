@@ -248,24 +248,24 @@ Partial Public Class Form1
                 ' The low byte of the count reset value comes from register 9.
                 I = rData(9).bit7 & rData(9).bit6 & rData(9).bit5 & rData(9).bit4 & rData(9).bit3 & rData(9).bit2 & rData(9).bit1 & rData(9).bit0
                 A = BinaryToHex1(I)
-                mdata.dReg04(7) = rData(4).bit7
-                mdata.dReg04(6) = rData(4).bit6
-                mdata.dReg04(5) = rData(4).bit5
-                mdata.dReg04(4) = rData(4).bit4
-                mdata.dReg04(3) = rData(4).bit3
-                mdata.dReg04(2) = rData(4).bit2
-                mdata.dReg04(1) = rData(4).bit1
-                mdata.dReg04(0) = rData(4).bit0
+                mdata.dReg09(7) = rData(9).bit7
+                mdata.dReg09(6) = rData(9).bit6
+                mdata.dReg09(5) = rData(9).bit5
+                mdata.dReg09(4) = rData(9).bit4
+                mdata.dReg09(3) = rData(9).bit3
+                mdata.dReg09(2) = rData(9).bit2
+                mdata.dReg09(1) = rData(9).bit1
+                mdata.dReg09(0) = rData(9).bit0
                 I = "000" & rdata(10).bit4 & rData(10).bit3 & rData(10).bit2 & rData(10).bit1 & rData(10).bit0
                 B = BinaryToHex1(I)
                 ' This uses the same 13-bit weighting as the feedback count: high part * 256 + low
                 ' byte.
                 txt_CountReset.Text = CDbl(B) * 256 + CDbl(A)
-                mdata.dReg05(4) = rData(5).bit4
-                mdata.dReg05(3) = rData(5).bit3
-                mdata.dReg05(2) = rData(5).bit2
-                mdata.dReg05(1) = rData(5).bit1
-                mdata.dReg05(0) = rData(5).bit0
+                mdata.dReg0A(4) = rData(10).bit4
+                mdata.dReg0A(3) = rData(10).bit3
+                mdata.dReg0A(2) = rData(10).bit2
+                mdata.dReg0A(1) = rData(10).bit1
+                mdata.dReg0A(0) = rData(10).bit0
 
             Case Is = 12 'Register B,C
                 ' Bit 5 of register 12 selects the HD or SD clock. Only bits 4 to 0 of register 12

@@ -606,6 +606,13 @@ Partial Public Class Form1
         End Select
     End Sub
 
+    ''' <summary>
+    ''' Polls the device status on each tick while Auto Update Device Status is checked.
+    ''' </summary>
+    Private Sub aTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aTimer.Tick
+        If chkAutoUpdate.Checked Then Timer()
+    End Sub
+
 
     ''' <summary>
     ''' The parameter data shadows the form field of the same name. StatusInfo reads the field, so
@@ -718,32 +725,32 @@ Partial Public Class Form1
         mdata.dReg00(7) = 1
     End Sub
 
-    Private Sub rd_Ref_Sel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_Ref_Sel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Ref_Sel.Click
         mdata.dReg00(5) = 0
     End Sub
 
-    Private Sub rd_I2CRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_I2CRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_I2CRef.Click
         mdata.dReg00(5) = 1
     End Sub
 
     ''' <summary>
     ''' dReg02 bit 5 and dReg08 bit 5 are set only by these handlers, never by Defaults.
     ''' </summary>
-    Private Sub rd_Init_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_Init_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Init.Click
         mdata.dReg02(5) = 1
     End Sub
 
-    Private Sub rd_Ref_IP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_Ref_IP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_Ref_IP.Click
         mdata.dReg02(5) = 0
     End Sub
 
 
 
-    Private Sub rd_EN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_EN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_EN.Click
         mdata.dReg08(5) = 0
     End Sub
 
-    Private Sub rd_DIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rd_DIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rd_DIS.Click
         mdata.dReg08(5) = 1
     End Sub
 End Class

@@ -49,6 +49,14 @@ Public Class JobTests
         Return captions
     End Function
 
+    Private Shared Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        Do While Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     Private Shared Sub CallPrivate(ByVal f As Form1, ByVal name As String, ByVal ParamArray args() As Object)
         GetType(Form1).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
     End Sub
@@ -157,6 +165,85 @@ Public Class JobTests
             f.txt_Write.Text = "300"
             Assert.Equal({"LMH1982 I2C Interface"}, Dialogs(Sub() f.btnWrite.PerformClick()))
             Assert.Equal(CByte(200), Chip(21))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job05_ReadAllSetsGUIGridAndLights()
+        Using f = Open()
+            SetChip(0, &H25) ' pin 6 I2C reference select, H sync error 5
+            SetChip(1, &H85) ' lock control 16; GEN and REF locked, SD not
+            SetChip(4, &HE8)
+            SetChip(5, 3)
+            SetChip(9, 7)
+            SetChip(10, &H21) ' TOF init, count high bits 1
+            f.btnReadAll.PerformClick()
+            Assert.Equal("5", f.txt_HSync.Text)
+            Assert.True(f.rd_I2CRef.Checked)
+            Assert.Equal("16", f.txt_Lock.Text)
+            Assert.Equal("1000", f.txt_Feedback.Text)
+            Assert.Equal("263", f.txt_CountReset.Text)
+            Assert.Equal("1", f.btnInit.Text)
+            Assert.Equal(Color.Green, f.rec_GEN.FillColor)
+            Assert.Equal(Color.Red, f.rec_SD.FillColor)
+            Assert.Equal(Color.Green, f.rec_REF.FillColor)
+            Assert.Equal("85", f.DataGrid.Item(1, 1).Value)
+            Assert.Equal("11101000", f.DataGrid.Item(2, 4).Value)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job08_BitControlsReachChipWithNextWriteAll()
+        Using f = Open()
+            f.rd_DIS.PerformClick()
+            f.rd_Init.PerformClick()
+            f.btnVSyncA.PerformClick()
+            Assert.Equal("1", f.btnVSyncA.Text)
+            f.btnWriteAll.PerformClick()
+            Assert.Equal(CByte(&H24), Chip(8)) ' TOF output disabled (bit 5) beside the defaults
+            Assert.Equal(CByte(&H24), Chip(2)) ' TOF init on pin 6 (bit 5), V sync A (bit 2)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job09_TOFWriteAfterReadAllKeepsCountBits()
+        Using f = Open()
+            SetChip(10, &H21)
+            SetChip(&H1C, &HFF)
+            f.btnReadAll.PerformClick()
+            f.btnDisTOF.PerformClick()
+            f.btnTOF.PerformClick()
+            Assert.Equal(CByte(&HA1), Chip(10))
+            Assert.Equal(CByte(0), Chip(&H1C))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job10_ChargePumpChangeIsWrittenAtOnce()
+        Using f = Open()
+            f.numICP1.Value = 20
+            Assert.Equal(CByte(&H94), Chip(19)) ' bit 7 kept, 10100 in bits 4 to 0
+            f.numICP2.Value = 5
+            f.numICP3.Value = 2
+            Assert.Equal(CByte(&H52), Chip(20))
+            f.numICP4.Value = 3
+            Assert.Equal(CByte(3), Chip(6))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job11_StatusPollFollowsRegister1OnlyWhileChecked()
+        Using f = Open()
+            SetChip(1, &H5) ' GEN and REF locked, SD not
+            f.cmbTime.SelectedIndex = 0
+            Pump(400)
+            Assert.Equal(Color.Red, f.rec_GEN.FillColor)
+            f.chkAutoUpdate.Checked = True
+            Pump(400)
+            Assert.Equal(Color.Green, f.rec_GEN.FillColor)
+            Assert.Equal(Color.Red, f.rec_SD.FillColor)
+            Assert.Equal(Color.Green, f.rec_REF.FillColor)
+            Assert.Equal(5000, f.aTimer.Interval)
         End Using
     End Sub
 
