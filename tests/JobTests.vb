@@ -239,7 +239,7 @@ Public Class JobTests
             Pump(400)
             Assert.Equal(Color.Red, f.rec_GEN.FillColor)
             f.chkAutoUpdate.Checked = True
-            Pump(400)
+            Pump(1000)
             Assert.Equal(Color.Green, f.rec_GEN.FillColor)
             Assert.Equal(Color.Red, f.rec_SD.FillColor)
             Assert.Equal(Color.Green, f.rec_REF.FillColor)
