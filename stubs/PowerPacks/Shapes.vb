@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 Namespace Microsoft.VisualBasic.PowerPacks
 
     Public Enum FillStyle
-        Transparent
         Solid
     End Enum
 
@@ -31,7 +30,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Public Property BackColor As Color
         Public Property BorderColor As Color = Color.Black
         Public Property FillGradientColor As Color
-        Public Property FillStyle As FillStyle = FillStyle.Transparent
+        Public Property FillStyle As FillStyle
 
         Public Property FillColor As Color
             Get
@@ -45,11 +44,9 @@ Namespace Microsoft.VisualBasic.PowerPacks
 
         Friend Overrides Sub Draw(ByVal g As Graphics)
             Dim r As New Rectangle(Location, Size)
-            If FillStyle = FillStyle.Solid Then
-                Using b As New SolidBrush(FillColor)
-                    g.FillRectangle(b, r)
-                End Using
-            End If
+            Using b As New SolidBrush(FillColor)
+                g.FillRectangle(b, r)
+            End Using
             Using p As New Pen(BorderColor)
                 g.DrawRectangle(p, r)
             End Using
