@@ -357,7 +357,7 @@ Public Class Data
 
     ''' <summary>
     ''' Only bits 0 to 3 are ever set here, so the byte is always between &amp;H00 and &amp;H0F. An
-    ''' input matching no branch, such as 18 or a negative value, leaves dReg05 as it was.
+    ''' input matching no branch, such as a negative value, leaves dReg05 as it was.
     ''' </summary>
     Public Sub DefaultReg05(ByVal InputVideo As Integer, ByVal OutputClocks As Integer)
 
@@ -444,7 +444,7 @@ Public Class Data
             dReg05(5) = 0
             dReg05(6) = 0
             dReg05(7) = 0
-        ElseIf InputVideo = 10 Or InputVideo = 15 Or InputVideo = 17 Then
+        ElseIf InputVideo = 10 Or InputVideo = 15 Or InputVideo = 17 Or InputVideo = 18 Then
 
             dReg05(0) = 1
             dReg05(1) = 1
