@@ -26,10 +26,10 @@ Partial Public Class Form1
         'Write all of the Fields to the Chip and Save Them to the Data for reference
         'F. Get the Data Values here .
         'N. Check and Get the Data Values here.
-        G = CONVHEXTOBIN(Hex(txt_HSync.Text))
+        G = If(IsNumeric(txt_HSync.Text), CONVHEXTOBIN(Hex(txt_HSync.Text)), "-1")
         ' G is a string, so comparing it with a number converts the binary digits to a decimal
         ' value. "111" (7) is the largest 3-bit pattern. Input 8 gives a string worth 1000 and is
-        ' rejected.
+        ' rejected. Text that is not a number gives "-1", which G < 0 rejects.
         If (G > 111 Or G < 0) Then
             MsgBox("Please Enter a HSync Error Value between 0 to 7", MsgBoxStyle.Critical, Me.Text)
             txt_HSync.Undo()
@@ -44,7 +44,7 @@ Partial Public Class Form1
             mdata.dReg00(0) = Val(ch(7))
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_Lock.Text))
+        G = If(IsNumeric(txt_Lock.Text), CONVHEXTOBIN(Hex(txt_Lock.Text)), "-1")
         If (G > 11111 Or G < 0) Then
             MsgBox("Please Enter a Lock Control Value between 0 to 31", MsgBoxStyle.Critical, Me.Text)
             txt_Lock.Undo()
@@ -60,7 +60,7 @@ Partial Public Class Form1
             mdata.dReg01(3) = Val(ch(7))
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_Divide.Text))
+        G = If(IsNumeric(txt_Divide.Text), CONVHEXTOBIN(Hex(txt_Divide.Text)), "-1")
         If (G > 11 Or G < 0) Then
             MsgBox("Please Enter a HRef Divide Value between 0 to 3", MsgBoxStyle.Critical, Me.Text)
             txt_Divide.Undo()
@@ -72,7 +72,7 @@ Partial Public Class Form1
             mdata.dReg03(0) = Val(ch(7))
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_Feedback.Text))
+        G = If(IsNumeric(txt_Feedback.Text), CONVHEXTOBIN(Hex(txt_Feedback.Text)), "-1")
         If (G > 1111111111111 Or G < 0) Then
             MsgBox("Please Enter a Feedback Divide Value between 0 to 8191", MsgBoxStyle.Critical, Me.Text)
             txt_Feedback.Undo()
@@ -134,7 +134,7 @@ Partial Public Class Form1
             End If
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_CountReset.Text))
+        G = If(IsNumeric(txt_CountReset.Text), CONVHEXTOBIN(Hex(txt_CountReset.Text)), "-1")
         If (G > 1111111111111 Or G < 0) Then
             MsgBox("Please Enter a TOF Count Reset Value between 0 to 8191", MsgBoxStyle.Critical, Me.Text)
             txt_CountReset.Undo()
@@ -187,7 +187,7 @@ Partial Public Class Form1
             End If
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_Pixel.Text))
+        G = If(IsNumeric(txt_Pixel.Text), CONVHEXTOBIN(Hex(txt_Pixel.Text)), "-1")
         If (G > 1111111111111 Or G < 0) Then
             MsgBox("Please Enter a Output Format Pixels per line Value between 0 to 8191", MsgBoxStyle.Critical, Me.Text)
             txt_Pixel.Undo()
@@ -240,7 +240,7 @@ Partial Public Class Form1
             End If
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_Lines.Text))
+        G = If(IsNumeric(txt_Lines.Text), CONVHEXTOBIN(Hex(txt_Lines.Text)), "-1")
         If (G > 111111111111 Or G < 0) Then
             MsgBox("Please Enter a Output Format Lines per frame Value between 0 to 4095", MsgBoxStyle.Critical, Me.Text)
             txt_Lines.Undo()
@@ -281,7 +281,7 @@ Partial Public Class Form1
             End If
         End If
 
-        G = CONVHEXTOBIN(Hex(txt_InputLines.Text))
+        G = If(IsNumeric(txt_InputLines.Text), CONVHEXTOBIN(Hex(txt_InputLines.Text)), "-1")
         A = G
         If (G > 111111111111 Or G < 0) Then
             MsgBox("Please Enter a Input Format Lines per frame Value between 0 to 4095", MsgBoxStyle.Critical, Me.Text)
@@ -322,7 +322,7 @@ Partial Public Class Form1
         End If
 
         ' Ensure the Offset is ok
-        G = CONVHEXTOBIN(Hex(txt_TOFOffset.Text))
+        G = If(IsNumeric(txt_TOFOffset.Text), CONVHEXTOBIN(Hex(txt_TOFOffset.Text)), "-1")
         If (G > 111111111111 Or G < 0) Then
             MsgBox("Please Enter a TOF Offset Value between 0 to 4095", MsgBoxStyle.Critical, Me.Text)
             txt_TOFOffset.Undo()
