@@ -653,7 +653,7 @@ Partial Public Class Form1
         If e.ColumnIndex = 2 Then
 
             Try
-                DataGrid.Item(1, e.RowIndex).Value = (Hex(DataGrid.CurrentCell.Value.ToString))
+                DataGrid.Item(1, e.RowIndex).Value = (Hex(BinaryToHex1(DataGrid.CurrentCell.Value.ToString)))
             Catch ex As Exception
                 MessageBox.Show("Please Enter the correct value and format", "LMH1982", MessageBoxButtons.OK)
                 DataGrid.CurrentCell.Selected = True
