@@ -616,12 +616,13 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' The parameter data shadows the form field of the same name. StatusInfo reads the field, so
-    ''' label 5 shows the field's last value, not the byte passed here.
+    ''' the byte passed here is copied into it for label 5.
     ''' </summary>
     Private Sub Write(ByVal Register As Byte, ByVal data As Byte)
         ' Uses the same device address and trailing arguments as the status read in Timer. The
         ' returned code is kept in rc for StatusInfo.
         rc = WriteToDevice(&H2F8, CType(Register, Byte), CType(data, Byte), 0, 110)
+        Me.data = data
         StatusInfo(Register)
     End Sub
 
