@@ -137,6 +137,9 @@ Public Class JobTests
             f.txt_HSync.Text = "3"
             f.txt_TOFOffset.Text = "600" ' more than the 525 input lines
             Assert.Equal({f.Text}, Dialogs(Sub() f.btnWriteAll.PerformClick()))
+            f.txt_TOFOffset.Text = "0"
+            f.txt_Feedback.Text = "" ' not a number
+            Assert.Equal({f.Text}, Dialogs(Sub() f.btnWriteAll.PerformClick()))
             Assert.Equal(CByte(&H55), Chip(0))
             Assert.Equal(CByte(&H55), Chip(4))
         End Using
@@ -245,6 +248,14 @@ Public Class JobTests
             Assert.Equal(Color.Green, f.rec_REF.FillColor)
             Assert.Equal(5000, f.aTimer.Interval)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job15_Register05DefaultForInput18IsThatOfInput15()
+        Dim d As New Data()
+        d.DefaultReg05(4, 0)
+        d.DefaultReg05(18, 0)
+        Assert.Equal(CByte(&HF), d.BinaryToHex())
     End Sub
 
     <Fact>
