@@ -1,5 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents numICP2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents numICP4 As System.Windows.Forms.NumericUpDown

@@ -1,8 +1,4 @@
-Imports System.IO
-
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents cmbInputVideo As System.Windows.Forms.ComboBox
     Friend WithEvents cmbOutputVideo As System.Windows.Forms.ComboBox

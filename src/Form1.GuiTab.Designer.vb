@@ -1,5 +1,4 @@
 Partial Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl

@@ -1,8 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
-
-    'This is my local store for the data to write to the chip in one nice block.'
-    'N. Declare some basic variables'
 
     Friend WithEvents numICP1 As System.Windows.Forms.NumericUpDown
     Friend WithEvents txt_TOFOffset As System.Windows.Forms.TextBox
@@ -17,15 +13,10 @@ Partial Public Class Form1
     ''' Fields checked before it have already been repacked into mdata, though.
     ''' </summary>
     Private Sub WriteAll()
-        Dim A As String
         Dim G As String
         Dim ch() As Char
-        Dim ArrayPrimes As Integer()
-        ArrayPrimes = New Integer() {0, 0, 0, 0, 0, 0, 0, 0}
 
         'Write all of the Fields to the Chip and Save Them to the Data for reference
-        'F. Get the Data Values here .
-        'N. Check and Get the Data Values here.
         G = If(IsNumeric(txt_HSync.Text), CONVHEXTOBIN(Hex(txt_HSync.Text)), "-1")
         ' G is a string, so comparing it with a number converts the binary digits to a decimal
         ' value. "111" (7) is the largest 3-bit pattern. Input 8 gives a string worth 1000 and is
@@ -282,7 +273,6 @@ Partial Public Class Form1
         End If
 
         G = If(IsNumeric(txt_InputLines.Text), CONVHEXTOBIN(Hex(txt_InputLines.Text)), "-1")
-        A = G
         If (G > 111111111111 Or G < 0) Then
             MsgBox("Please Enter a Input Format Lines per frame Value between 0 to 4095", MsgBoxStyle.Critical, Me.Text)
             txt_InputLines.Undo()

@@ -1,8 +1,4 @@
-Imports System.IO.Ports
-Imports Microsoft.VisualBasic.PowerPacks
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents btnReadAll As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip

@@ -1,5 +1,4 @@
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' TOF reset counts, indexed (index2, index1): the output and reference frame-rate classes,

@@ -1,7 +1,4 @@
-Imports Microsoft.VisualBasic.PowerPacks
-
 Partial Public Class Form1
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents btnPulse As System.Windows.Forms.Button
     Friend WithEvents btnVSyncB As System.Windows.Forms.Button

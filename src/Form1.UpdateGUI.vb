@@ -1,8 +1,4 @@
-Imports System.Threading.Thread
-Imports System.IO.Ports
-
 Partial Public Class Form1
-    Inherits Form
 
     ''' <summary>
     ''' Refreshes the controls for the register group selected by int and copies each bit read from
@@ -12,7 +8,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub UpdateGUI()
         Dim A, B, C, D, E, F, G, H, I, J, K, L, M, N, O As String
-        Dim UA As Integer
         ' Multi-register fields are handled once, under the higher register number. For example,
         ' Case 5 reads registers 4 and 5 together, so there is no Case 4.
         Select Case int
