@@ -9,9 +9,7 @@ Partial Public Class Form1
 #Region "Write New Data To 20 (0x14) then reload"
 
     Private Sub numICP2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP2.ValueChanged
-        Dim chars As Char()
-        Dim strByte As String = CONVHEXTOBIN(Hex(numICP2.Value))
-        chars = strByte.ToCharArray
+        Dim chars As Char() = CONVHEXTOBIN(Hex(numICP2.Value)).ToCharArray
 
         ' Characters 4 to 7 fill bits 7 to 4 of register 20. numICP3 fills bits 3 to 0 of the same
         ' register.
@@ -25,9 +23,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub numICP3_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP3.ValueChanged
-        Dim chars As Char()
-        Dim strByte As String = CONVHEXTOBIN(Hex(numICP3.Value))
-        chars = strByte.ToCharArray
+        Dim chars As Char() = CONVHEXTOBIN(Hex(numICP3.Value)).ToCharArray
 
         mdata.dReg14(3) = Val(chars(4))
         mdata.dReg14(2) = Val(chars(5))
@@ -38,9 +34,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub numICP4_ValueChanged(sender As System.Object, e As System.EventArgs) Handles numICP4.ValueChanged
-        Dim chars As Char()
-        Dim strByte As String = CONVHEXTOBIN(Hex(numICP4.Value))
-        chars = strByte.ToCharArray
+        Dim chars As Char() = CONVHEXTOBIN(Hex(numICP4.Value)).ToCharArray
 
         ' Only bits 3 to 0 of register 6 change here. Bits 7 to 4 are rewritten from mdata.dReg06.
         mdata.dReg06(3) = Val(chars(4))
@@ -58,16 +52,12 @@ Partial Public Class Form1
 #Region "Read and load registers 0 to 27"
     Private Sub btnReadAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadAll.Click, btnRealAllToolStripMenuItem.Click
         Dim chars As Char()
-        Dim strByte As String
-        Dim bA As Byte = CByte(0)
         int = 0
         ' Runs for int 0 through 28, so rData needs at least 29 entries. Each pass reads one
         ' register address.
         Do
-            bA = CByte(int)
-            rc = ReadFromDevice(760, bA, data, 0, 110)
-            strByte = CONVHEXTOBIN(Hex(data))
-            chars = strByte.ToCharArray
+            rc = ReadFromDevice(760, int, data, 0, 110)
+            chars = CONVHEXTOBIN(Hex(data)).ToCharArray
             ' Character 7 of the string becomes bit0 and character 0 becomes bit7.
             rData(int).bit0 = Val(chars(7))
             rData(int).bit1 = Val(chars(6))

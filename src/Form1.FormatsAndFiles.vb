@@ -574,7 +574,6 @@ Partial Public Class Form1
 
         ' False makes the writer replace an existing file instead of appending to it.
         Dim writer As New IO.StreamWriter(filename, False)
-        Dim str As String
 
         ' Row count is fixed at 33 to match the grid's register rows, and OpenFile fills rows in
         ' the same order.
@@ -582,8 +581,7 @@ Partial Public Class Form1
             ' The trailing comma on each line is what lets OpenFile split the file on commas alone
             ' into hex/binary pairs. Rows 0 to 32 are written, so the grid needs at least 33 rows
             ' with a value in both columns.
-            str = DataGrid.Item(1, int).Value.ToString + "," + DataGrid.Item(2, int).Value.ToString + ","
-            writer.WriteLine(str)
+            writer.WriteLine(DataGrid.Item(1, int).Value.ToString + "," + DataGrid.Item(2, int).Value.ToString + ",")
         Next
         writer.Close()
 
@@ -637,7 +635,7 @@ Partial Public Class Form1
         ' either one rewrites the other, and the bits are then taken from column 2.
         If e.ColumnIndex = 1 Then
             Try
-                DataGrid.Item(2, e.RowIndex).Value = (CONVHEXTOBIN(DataGrid.CurrentCell.Value.ToString))
+                DataGrid.Item(2, e.RowIndex).Value = CONVHEXTOBIN(DataGrid.CurrentCell.Value.ToString)
             Catch ex As Exception
                 MessageBox.Show("Please Enter the correct value and format", "LMH1982", MessageBoxButtons.OK)
                 ' Leaving here on a failed conversion skips the bit update below, so the row's
@@ -649,7 +647,7 @@ Partial Public Class Form1
         If e.ColumnIndex = 2 Then
 
             Try
-                DataGrid.Item(1, e.RowIndex).Value = (Hex(BinaryToHex1(DataGrid.CurrentCell.Value.ToString)))
+                DataGrid.Item(1, e.RowIndex).Value = Hex(BinaryToHex1(DataGrid.CurrentCell.Value.ToString))
             Catch ex As Exception
                 MessageBox.Show("Please Enter the correct value and format", "LMH1982", MessageBoxButtons.OK)
                 DataGrid.CurrentCell.Selected = True

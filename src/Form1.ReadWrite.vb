@@ -385,7 +385,6 @@ Partial Public Class Form1
 #Region "Read & Write to the Chip section"
     'Read From Device'
     Private Sub btnRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRead.Click
-        Dim a As String
         Dim reg As Byte = 0
         Try
             ' The register address is the combo's SelectedIndex, so the item order in cmbReg must
@@ -401,11 +400,10 @@ Partial Public Class Form1
         End Try
         ' The value read is shown three ways: as hex, decimal and binary entries, with the hex
         ' form left visible in the box.
-        a = CONVHEXTOBIN(Hex(data))
         CmbReadResults.Items.Clear()
         CmbReadResults.Items.Add("0x" & Hex(data) & "h")
         CmbReadResults.Items.Add(data & "d")
-        CmbReadResults.Items.Add(a & "b")
+        CmbReadResults.Items.Add(CONVHEXTOBIN(Hex(data)) & "b")
         CmbReadResults.Text = "0x" & Hex(data) & "h"
         StatusInfo(reg)
         ToolStripStatusLabel5.Text = ""
@@ -437,10 +435,7 @@ Partial Public Class Form1
     ''' dReg13 array is also resent by WriteAll, so a later Write All keeps this setting.
     ''' </summary>
     Private Sub numICP1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numICP1.ValueChanged
-        Dim a As String
-        Dim ch As Char()
-        a = CONVHEXTOBIN(Hex(numICP1.Value))
-        ch = a.ToCharArray
+        Dim ch As Char() = CONVHEXTOBIN(Hex(numICP1.Value)).ToCharArray
         ' Only ch(3) to ch(7) are used, so the value lands in bits 4 to 0 of dReg13 and anything
         ' above 31 loses its upper bits.
         mdata.dReg13(4) = Val(ch(3))

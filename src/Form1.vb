@@ -433,11 +433,10 @@ Partial Public Class Form1
                 ' value in label 5. The code it leaves in rc is what the next StatusInfo call
                 ' reports.
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
                 ' Character positions 5, 6 and 7 of the converted string drive GEN, SD and REF in
                 ' that order. Any character whose Val is not 1 gives red. The string must hold at
                 ' least eight characters or the indexing throws.
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -465,8 +464,7 @@ Partial Public Class Form1
                 aTimer.Interval = 10000
                 aTimer.Enabled = True
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -494,8 +492,7 @@ Partial Public Class Form1
                 aTimer.Interval = 15000
                 aTimer.Enabled = True
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -522,8 +519,7 @@ Partial Public Class Form1
                 aTimer.Interval = 20000
                 aTimer.Enabled = True
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -550,8 +546,7 @@ Partial Public Class Form1
                 aTimer.Interval = 25000
                 aTimer.Enabled = True
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -578,8 +573,7 @@ Partial Public Class Form1
                 aTimer.Interval = 30000
                 aTimer.Enabled = True
                 rc = ReadFromDevice(&H2F8, 1, data, 0, 110)
-                Dim value As String = CONVHEXTOBIN(Hex(data))
-                Dim BinAry As Char() = value.ToCharArray()
+                Dim BinAry As Char() = CONVHEXTOBIN(Hex(data)).ToCharArray()
                 'Assign value to Rectangles depending on LD value
                 If Val(BinAry(5)) = 1 Then
                     'Flag High / Cable connected
@@ -620,7 +614,7 @@ Partial Public Class Form1
     Private Sub Write(ByVal Register As Byte, ByVal data As Byte)
         ' Uses the same device address and trailing arguments as the status read in Timer. The
         ' returned code is kept in rc for StatusInfo.
-        rc = WriteToDevice(&H2F8, CType(Register, Byte), CType(data, Byte), 0, 110)
+        rc = WriteToDevice(&H2F8, Register, data, 0, 110)
         Me.data = data
         StatusInfo(Register)
     End Sub
