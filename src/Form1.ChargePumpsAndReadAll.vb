@@ -52,25 +52,25 @@ Partial Public Class Form1
 #Region "Read and load registers 0 to 27"
     Private Sub btnReadAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReadAll.Click, btnRealAllToolStripMenuItem.Click
         Dim chars As Char()
-        int = 0
-        ' Runs for int 0 through 28, so rData needs at least 29 entries. Each pass reads one
-        ' register address.
+        currentRegister = 0
+        ' Runs for currentRegister 0 through 28, so rData needs at least 29 entries. Each pass reads
+        ' one register address.
         Do
-            rc = ReadFromDevice(760, int, data, 0, 110)
+            rc = ReadFromDevice(760, currentRegister, data, 0, 110)
             chars = CONVHEXTOBIN(Hex(data)).ToCharArray
             ' Character 7 of the string becomes bit0 and character 0 becomes bit7.
-            rData(int).bit0 = Val(chars(7))
-            rData(int).bit1 = Val(chars(6))
-            rData(int).bit2 = Val(chars(5))
-            rData(int).bit3 = Val(chars(4))
-            rData(int).bit4 = Val(chars(3))
-            rData(int).bit5 = Val(chars(2))
-            rData(int).bit6 = Val(chars(1))
-            rData(int).bit7 = Val(chars(0))
+            rData(currentRegister).bit0 = Val(chars(7))
+            rData(currentRegister).bit1 = Val(chars(6))
+            rData(currentRegister).bit2 = Val(chars(5))
+            rData(currentRegister).bit3 = Val(chars(4))
+            rData(currentRegister).bit4 = Val(chars(3))
+            rData(currentRegister).bit5 = Val(chars(2))
+            rData(currentRegister).bit6 = Val(chars(1))
+            rData(currentRegister).bit7 = Val(chars(0))
             '' Display the values
             UpdateGUI()
-            int = int + 1
-        Loop Until int > 28
+            currentRegister = currentRegister + 1
+        Loop Until currentRegister > 28
         LoadRegistersToGrid1()
     End Sub
 

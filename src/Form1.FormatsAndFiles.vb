@@ -577,11 +577,11 @@ Partial Public Class Form1
 
         ' Row count is fixed at 33 to match the grid's register rows, and OpenFile fills rows in
         ' the same order.
-        For int As Integer = 0 To 32
+        For row As Integer = 0 To 32
             ' The trailing comma on each line is what lets OpenFile split the file on commas alone
             ' into hex/binary pairs. Rows 0 to 32 are written, so the grid needs at least 33 rows
             ' with a value in both columns.
-            writer.WriteLine(DataGrid.Item(1, int).Value.ToString + "," + DataGrid.Item(2, int).Value.ToString + ",")
+            writer.WriteLine(DataGrid.Item(1, row).Value.ToString + "," + DataGrid.Item(2, row).Value.ToString + ",")
         Next
         writer.Close()
 
@@ -611,16 +611,16 @@ Partial Public Class Form1
 
         ' Each line written by CreateFile is "hex,bin," so splitting the whole text on commas
         ' gives hex, bin, newline+hex, bin, and so on, ending with a piece that holds only the
-        ' last line break. The int += 1 inside the body makes each pass consume two pieces. The
-        ' bound Length - 2 keeps int + 1 in range and drops that final piece. For 33 saved lines
+        ' last line break. The index += 1 inside the body makes each pass consume two pieces. The
+        ' bound Length - 2 keeps index + 1 in range and drops that final piece. For 33 saved lines
         ' the split gives 67 pieces, paired (0,1) through (64,65), which fill rows 0 to 32.
-        For int As Integer = 0 To result.Length - 2
+        For index As Integer = 0 To result.Length - 2
             Application.DoEvents()
             ' Trim removes the line break left in front of every hex piece after the first. The
             ' binary piece follows a comma directly and needs no trimming.
-            DataGrid.Item(1, counter).Value = result(int).Trim
-            DataGrid.Item(2, counter).Value = result(int + 1)
-            int += 1
+            DataGrid.Item(1, counter).Value = result(index).Trim
+            DataGrid.Item(2, counter).Value = result(index + 1)
+            index += 1
             counter += 1
         Next
 

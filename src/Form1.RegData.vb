@@ -24,18 +24,18 @@ Partial Public Class Form1
     ''' rData must be sized to at least 33 before this runs.
     ''' </summary>
     Private Sub Update_rData()
-        For int = 0 To 32
+        For currentRegister = 0 To 32
             ' The text is read most significant bit first: "10000001" sets bit7 and bit0 to 1.
             ' Text shorter than eight characters throws here.
-            Dim t() As Char = Me.DataGrid.Item(2, int).Value.ToString.ToCharArray
-            rData(int).bit0 = Val(t.GetValue(7))
-            rData(int).bit1 = Val(t.GetValue(6))
-            rData(int).bit2 = Val(t.GetValue(5))
-            rData(int).bit3 = Val(t.GetValue(4))
-            rData(int).bit4 = Val(t.GetValue(3))
-            rData(int).bit5 = Val(t.GetValue(2))
-            rData(int).bit6 = Val(t.GetValue(1))
-            rData(int).bit7 = Val(t.GetValue(0))
+            Dim t() As Char = Me.DataGrid.Item(2, currentRegister).Value.ToString.ToCharArray
+            rData(currentRegister).bit0 = Val(t.GetValue(7))
+            rData(currentRegister).bit1 = Val(t.GetValue(6))
+            rData(currentRegister).bit2 = Val(t.GetValue(5))
+            rData(currentRegister).bit3 = Val(t.GetValue(4))
+            rData(currentRegister).bit4 = Val(t.GetValue(3))
+            rData(currentRegister).bit5 = Val(t.GetValue(2))
+            rData(currentRegister).bit6 = Val(t.GetValue(1))
+            rData(currentRegister).bit7 = Val(t.GetValue(0))
             UpdateGUI()
         Next
     End Sub

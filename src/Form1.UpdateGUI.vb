@@ -1,16 +1,16 @@
 Partial Public Class Form1
 
     ''' <summary>
-    ''' Refreshes the controls for the register group selected by int and copies each bit read from
-    ''' rData into that register's dReg array. The dReg arrays are indexed by bit position, so
-    ''' dReg00(7) holds bit 7 of register 0. Values of int with no Case leave the form and the
-    ''' arrays unchanged.
+    ''' Refreshes the controls for the register group selected by currentRegister and copies each
+    ''' bit read from rData into that register's dReg array. The dReg arrays are indexed by bit
+    ''' position, so dReg00(7) holds bit 7 of register 0. Values of currentRegister with no Case
+    ''' leave the form and the arrays unchanged.
     ''' </summary>
     Private Sub UpdateGUI()
         Dim low, high, hdClockBits As String
         ' Multi-register fields are handled once, under the higher register number. For example,
         ' Case 5 reads registers 4 and 5 together, so there is no Case 4.
-        Select Case int
+        Select Case currentRegister
             Case Is = 0 'Register 0
                 ' Each single-bit field checks one of two radio buttons. Checking one of them
                 ' clears its partner, so the pair always shows the current bit.

@@ -11,7 +11,7 @@ Partial Public Class Form1
     Public Const ERROR_NOACK1 = &H86
     Public Const ERROR_NOACK2 = &H87
     Public Const ERROR_NOACK = &H88
-    Dim int As Integer
+    Dim currentRegister As Integer
 
     Friend WithEvents ToolStripStatusLabel3 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripStatusLabel4 As System.Windows.Forms.ToolStripStatusLabel
