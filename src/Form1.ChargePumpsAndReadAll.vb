@@ -71,7 +71,7 @@ Partial Public Class Form1
             UpdateGUI()
             currentRegister = currentRegister + 1
         Loop Until currentRegister > 28
-        LoadRegistersToGrid1()
+        LoadReadRegistersToGrid()
     End Sub
 
 #End Region

@@ -4,8 +4,8 @@ Partial Public Class Form1
     Friend WithEvents cmbOutputVideo As System.Windows.Forms.ComboBox
     Friend WithEvents DataGrid As System.Windows.Forms.DataGridView
 
-    Dim index1 As Integer
-    Dim index2 As Integer
+    Dim inputRateClass As Integer
+    Dim outputRateClass As Integer
     Private Sub cmbInputVideo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbInputVideo.SelectedIndexChanged
         ' Case numbers follow the order of the items in cmbInputVideo. Inserting or removing an
         ' item shifts every case after it, along with the checks for 23 and 24 below and in
@@ -19,7 +19,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 525
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 3
+                inputRateClass = 3
             Case 1  '576I DVD
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
@@ -28,7 +28,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 625
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 2
+                inputRateClass = 2
 
             Case 2      '483P59.94 DVD
                 rd_HSync.Checked = True
@@ -38,7 +38,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 525
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 6
+                inputRateClass = 6
 
             Case 3      '576P50/50 DVD
                 rd_HSync.Checked = True
@@ -48,7 +48,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 625
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 5
+                inputRateClass = 5
 
             Case 4      '720P50 DTV
                 rd_HSync.Checked = True
@@ -58,7 +58,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 7
+                inputRateClass = 7
 
             Case 5  '720P59.94 DTV
                 rd_HSync.Checked = True
@@ -71,7 +71,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 6
+                inputRateClass = 6
 
             Case 6  '720P60 DTV
                 rd_HSync.Checked = True
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 5
+                inputRateClass = 5
 
             Case 7  '1080I25 DTV
                 rd_HSync.Checked = True
@@ -91,7 +91,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 4
+                inputRateClass = 4
 
             Case 8      '1080I29.97 DTV
                 rd_HSync.Checked = True
@@ -101,7 +101,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 3
+                inputRateClass = 3
 
             Case 9  '1080I30 DTV
                 rd_HSync.Checked = True
@@ -111,7 +111,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 2
+                inputRateClass = 2
 
             Case 10  '1080I50 DTV
                 rd_HSync.Checked = True
@@ -121,7 +121,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 1
+                inputRateClass = 1
 
             Case 11  '1080I59.94 DTV
                 rd_HSync.Checked = True
@@ -131,7 +131,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 750
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 0
+                inputRateClass = 0
 
             Case 12  '1035I60 DTV
                 rd_HSync.Checked = True
@@ -141,7 +141,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 4
+                inputRateClass = 4
 
             Case 13  '1035I59.94 DTV
                 rd_HSync.Checked = True
@@ -151,7 +151,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 3
+                inputRateClass = 3
 
             Case 14  '1035I50 DTV
                 rd_HSync.Checked = True
@@ -161,7 +161,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 2
+                inputRateClass = 2
 
             Case 15  '1080p24 Consumer
                 rd_HSync.Checked = True
@@ -171,7 +171,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 7
+                inputRateClass = 7
 
             Case 16  '1080p29.97 Consumer
                 rd_HSync.Checked = True
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 6
+                inputRateClass = 6
 
             Case 17  '1080p30 Consumer
                 rd_HSync.Checked = True
@@ -191,7 +191,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 5
+                inputRateClass = 5
 
             Case 18  '1080p50 Consumer
                 rd_HSync.Checked = True
@@ -201,7 +201,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 4
+                inputRateClass = 4
 
             Case 19  '1080p59.94 Consumer
                 rd_HSync.Checked = True
@@ -211,7 +211,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 3
+                inputRateClass = 3
 
             Case 20  '1080p60 Consumer
                 rd_HSync.Checked = True
@@ -221,7 +221,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 2
+                inputRateClass = 2
 
             Case 21  '1080p60 Consumer
                 rd_HSync.Checked = True
@@ -231,7 +231,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 1
+                inputRateClass = 1
 
             Case 22  '1080P59.95 Consumer
                 rd_HSync.Checked = True
@@ -241,9 +241,9 @@ Partial Public Class Form1
                 txt_InputLines.Text = 1125
                 mdata.dReg1C(5) = 0
                 'set pll mode
-                index1 = 0
-            ' Cases 23 and 24 set neither index1 nor mdata.dReg1C(5), so both keep whatever the
-            ' previous selection left. Case 23 is the only one that sets dReg02(4) to 1, paired
+                inputRateClass = 0
+            ' Cases 23 and 24 set neither inputRateClass nor mdata.dReg1C(5), so both keep whatever
+            ' the previous selection left. Case 23 is the only one that sets dReg02(4) to 1, paired
             ' with rd_27Clock. Every other case pairs rd_HSync with 0.
             Case 23     '27MHz 48000
                 rd_27Clock.Checked = True
@@ -299,9 +299,9 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 0
                 txt_Pixel.Text = 1716
                 txt_Lines.Text = 525
-                ' index2, like index1, takes values 0 to 7 and is shared by several formats, for
-                ' example 3 for 480i, 720p(119.88Hz), 1080i(59.94Hz) and 1080p(59.94Hz).
-                index2 = 3
+                ' outputRateClass, like inputRateClass, takes values 0 to 7 and is shared by several
+                ' formats, for example 3 for 480i, 720p(119.88Hz), 1080i(59.94Hz) and 1080p(59.94Hz).
+                outputRateClass = 3
             Case 1  '576i(50Hz) SD/C
                 rd_7425.Checked = True 'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -312,7 +312,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 0
                 txt_Pixel.Text = 1728
                 txt_Lines.Text = 625
-                index2 = 2
+                outputRateClass = 2
             Case 2  '483p(59.94Hz) SD/C
                 rd_7425A.Checked = True  'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -323,7 +323,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 0
                 txt_Pixel.Text = 858
                 txt_Lines.Text = 525
-                index2 = 6
+                outputRateClass = 6
             Case 3  '576p(50Hz) SD/C
                 rd_7425.Checked = True   'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -334,7 +334,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 0
                 txt_Pixel.Text = 864
                 txt_Lines.Text = 625
-                index2 = 5
+                outputRateClass = 5
             Case 4  '720p(50Hz) HD-C
                 rd_7425.Checked = True    'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -345,7 +345,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 1650
                 txt_Lines.Text = 750
-                index2 = 7
+                outputRateClass = 7
             Case 5  '720p(59.94Hz) HD-C
                 rd_7425A.Checked = True   'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -356,7 +356,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 1650
                 txt_Lines.Text = 750
-                index2 = 6
+                outputRateClass = 6
             Case 6  '720p(60Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -367,7 +367,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 1980
                 txt_Lines.Text = 750
-                index2 = 5
+                outputRateClass = 5
             Case 7  '720p(100Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -378,7 +378,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 3300
                 txt_Lines.Text = 750
-                index2 = 4
+                outputRateClass = 4
             Case 8  '720p(119.88Hz) HD-C
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -389,7 +389,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 3300
                 txt_Lines.Text = 750
-                index2 = 3
+                outputRateClass = 3
             Case 9  '720p(120Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -400,7 +400,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 3960
                 txt_Lines.Text = 750
-                index2 = 2
+                outputRateClass = 2
             Case 10  '720p(240Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -411,7 +411,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 4125
                 txt_Lines.Text = 750
-                index2 = 1
+                outputRateClass = 1
             Case 11  '720p(239.76Hz) HD-C
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -422,7 +422,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 4125
                 txt_Lines.Text = 750
-                index2 = 0
+                outputRateClass = 0
             Case 12    '1080i(60Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -433,7 +433,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 4
+                outputRateClass = 4
             Case 13 '1080i(59.94Hz) HD-C
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -444,7 +444,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 3
+                outputRateClass = 3
             Case 14 '1080i(50Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -455,7 +455,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
-                index2 = 2
+                outputRateClass = 2
             Case 15 '1080p(23.976Hz) HD-C
                 rd_148.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
@@ -466,7 +466,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 7
+                outputRateClass = 7
             Case 16 '1080p(29.97Hz) HD-C
                 rd_148A.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
@@ -477,7 +477,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 6
+                outputRateClass = 6
             Case 17 '1080p(30Hz) HD-C
                 rd_148.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
@@ -488,7 +488,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
-                index2 = 5
+                outputRateClass = 5
             Case 18 '1080p(50Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -499,7 +499,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 4
+                outputRateClass = 4
             Case 19 '1080p(59.94Hz) HD-C
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -510,7 +510,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
-                index2 = 3
+                outputRateClass = 3
             Case 20 '1080p(60Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -521,7 +521,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
-                index2 = 2
+                outputRateClass = 2
             Case 21 '1080p(100Hz) HD-C
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -532,7 +532,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2750
                 txt_Lines.Text = 1125
-                index2 = 1
+                outputRateClass = 1
             Case 22 '1080p(119.88Hz) HD-C
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
@@ -543,7 +543,7 @@ Partial Public Class Form1
                 mdata.dReg0C(5) = 1
                 txt_Pixel.Text = 2750
                 txt_Lines.Text = 1125
-                index2 = 0
+                outputRateClass = 0
         End Select
 
         update_countReset()
@@ -647,7 +647,7 @@ Partial Public Class Form1
         If e.ColumnIndex = 2 Then
 
             Try
-                DataGrid.Item(1, e.RowIndex).Value = Hex(BinaryToHex1(DataGrid.CurrentCell.Value.ToString))
+                DataGrid.Item(1, e.RowIndex).Value = Hex(BinaryStringToHex(DataGrid.CurrentCell.Value.ToString))
             Catch ex As Exception
                 MessageBox.Show("Please Enter the correct value and format", "LMH1982", MessageBoxButtons.OK)
                 DataGrid.CurrentCell.Selected = True

@@ -1,8 +1,8 @@
 Partial Public Class Form1
 
     ''' <summary>
-    ''' TOF reset counts, indexed (index2, index1): the output and reference frame-rate classes,
-    ''' 0 = 23.98, 1 = 24, 2 = 25, 3 = 29.97, 4 = 30, 5 = 50, 6 = 59.94 and 7 = 60 frames/s. Each
+    ''' TOF reset counts, indexed (outputRateClass, inputRateClass): the output and reference
+    ''' frame-rate classes, 0 = 23.98, 1 = 24, 2 = 25, 3 = 29.97, 4 = 30, 5 = 50, 6 = 59.94 and 7 = 60 frames/s. Each
     ''' entry is the number of output frames after which both frame sequences line up again.
     ''' </summary>
     Dim TOFarray(,) As Integer = {
@@ -65,10 +65,10 @@ Partial Public Class Form1
     ''' <summary>
     ''' Shows each rData entry, as last read from the chip, in its grid row.
     ''' </summary>
-    Private Sub LoadRegistersToGrid1()
+    Private Sub LoadReadRegistersToGrid()
         For reg As Integer = 0 To UBound(rData)
             With rData(reg)
-                ShowRegister(reg, BinaryToHex1(.bit7 & .bit6 & .bit5 & .bit4 & .bit3 & .bit2 & .bit1 & .bit0))
+                ShowRegister(reg, BinaryStringToHex(.bit7 & .bit6 & .bit5 & .bit4 & .bit3 & .bit2 & .bit1 & .bit0))
             End With
         Next
     End Sub

@@ -49,9 +49,9 @@ Partial Public Class Form1
                     rd_FreeRun2.Checked = True
                     mdata.dReg00(3) = 0
                 End If
-                ' Every string passed to BinaryToHex1 is padded with leading "0" characters to
+                ' Every string passed to BinaryStringToHex is padded with leading "0" characters to
                 ' eight characters. A 3-bit field gets five zeros, and a 4-bit field gets four.
-                txt_HSync.Text = BinaryToHex1("00000" & rData(0).bit2 & rData(0).bit1 & rData(0).bit0)
+                txt_HSync.Text = BinaryStringToHex("00000" & rData(0).bit2 & rData(0).bit1 & rData(0).bit0)
                 mdata.dReg00(2) = rData(0).bit2
                 mdata.dReg00(1) = rData(0).bit1
                 mdata.dReg00(0) = rData(0).bit0
@@ -59,7 +59,7 @@ Partial Public Class Form1
             Case Is = 1 'Register 1
                 ' Bits 7 to 3 form the lock field. Bits 2 to 0 below only set the status lights
                 ' and are not copied into dReg01.
-                txt_Lock.Text = BinaryToHex1("000" & rData(1).bit7 & rData(1).bit6 & rData(1).bit5 & rData(1).bit4 & rData(1).bit3)
+                txt_Lock.Text = BinaryStringToHex("000" & rData(1).bit7 & rData(1).bit6 & rData(1).bit5 & rData(1).bit4 & rData(1).bit3)
                 mdata.dReg01(7) = rData(1).bit7
                 mdata.dReg01(6) = rData(1).bit6
                 mdata.dReg01(5) = rData(1).bit5
@@ -126,13 +126,13 @@ Partial Public Class Form1
                 End If
 
             Case Is = 3 'Register 3
-                txt_Divide.Text = BinaryToHex1("000000" & rData(3).bit1 & rData(3).bit0)
+                txt_Divide.Text = BinaryStringToHex("000000" & rData(3).bit1 & rData(3).bit0)
                 mdata.dReg03(1) = rData(3).bit1
                 mdata.dReg03(0) = rData(3).bit0
 
             Case Is = 5 'Register 4,5
                 ' The low byte of the feedback count comes from register 4, bit 7 first.
-                low = BinaryToHex1(rData(4).bit7 & rData(4).bit6 & rData(4).bit5 & rData(4).bit4 & rData(4).bit3 & rData(4).bit2 & rData(4).bit1 & rData(4).bit0)
+                low = BinaryStringToHex(rData(4).bit7 & rData(4).bit6 & rData(4).bit5 & rData(4).bit4 & rData(4).bit3 & rData(4).bit2 & rData(4).bit1 & rData(4).bit0)
                 mdata.dReg04(7) = rData(4).bit7
                 mdata.dReg04(6) = rData(4).bit6
                 mdata.dReg04(5) = rData(4).bit5
@@ -142,10 +142,10 @@ Partial Public Class Form1
                 mdata.dReg04(1) = rData(4).bit1
                 mdata.dReg04(0) = rData(4).bit0
                 ' The upper five bits of the count come from bits 4 to 0 of register 5.
-                high = BinaryToHex1("000" & rData(5).bit4 & rData(5).bit3 & rData(5).bit2 & rData(5).bit1 & rData(5).bit0)
+                high = BinaryStringToHex("000" & rData(5).bit4 & rData(5).bit3 & rData(5).bit2 & rData(5).bit1 & rData(5).bit0)
                 ' The high part is weighted by 256, so the count spans 13 bits. For example, high
                 ' bits 00001 with low byte 00000101 give 1 * 256 + 5 = 261. CDbl must be able to
-                ' parse the strings returned by BinaryToHex1.
+                ' parse the strings returned by BinaryStringToHex.
                 txt_Feedback.Text = CDbl(high) * 256 + CDbl(low)
                 mdata.dReg05(4) = rData(5).bit4
                 mdata.dReg05(3) = rData(5).bit3
@@ -154,7 +154,7 @@ Partial Public Class Form1
                 mdata.dReg05(0) = rData(5).bit0
 
             Case Is = 6 'Register 6 
-                numICP4.Text = BinaryToHex1("0000" & rData(6).bit3 & rData(6).bit2 & rData(6).bit1 & rData(6).bit0)
+                numICP4.Text = BinaryStringToHex("0000" & rData(6).bit3 & rData(6).bit2 & rData(6).bit1 & rData(6).bit0)
                 mdata.dReg06(3) = rData(6).bit3
                 mdata.dReg06(2) = rData(6).bit2
                 mdata.dReg06(1) = rData(6).bit1
@@ -235,7 +235,7 @@ Partial Public Class Form1
                     mdata.dReg0A(5) = 0
                 End If
                 ' The low byte of the count reset value comes from register 9.
-                low = BinaryToHex1(rData(9).bit7 & rData(9).bit6 & rData(9).bit5 & rData(9).bit4 & rData(9).bit3 & rData(9).bit2 & rData(9).bit1 & rData(9).bit0)
+                low = BinaryStringToHex(rData(9).bit7 & rData(9).bit6 & rData(9).bit5 & rData(9).bit4 & rData(9).bit3 & rData(9).bit2 & rData(9).bit1 & rData(9).bit0)
                 mdata.dReg09(7) = rData(9).bit7
                 mdata.dReg09(6) = rData(9).bit6
                 mdata.dReg09(5) = rData(9).bit5
@@ -244,7 +244,7 @@ Partial Public Class Form1
                 mdata.dReg09(2) = rData(9).bit2
                 mdata.dReg09(1) = rData(9).bit1
                 mdata.dReg09(0) = rData(9).bit0
-                high = BinaryToHex1("000" & rData(10).bit4 & rData(10).bit3 & rData(10).bit2 & rData(10).bit1 & rData(10).bit0)
+                high = BinaryStringToHex("000" & rData(10).bit4 & rData(10).bit3 & rData(10).bit2 & rData(10).bit1 & rData(10).bit0)
                 ' This uses the same 13-bit weighting as the feedback count: high part * 256 + low
                 ' byte.
                 txt_CountReset.Text = CDbl(high) * 256 + CDbl(low)
@@ -264,7 +264,7 @@ Partial Public Class Form1
                     rd_SDClock.Checked = True
                     mdata.dReg0C(5) = 0
                 End If
-                low = BinaryToHex1(rData(11).bit7 & rData(11).bit6 & rData(11).bit5 & rData(11).bit4 & rData(11).bit3 & rData(11).bit2 & rData(11).bit1 & rData(11).bit0)
+                low = BinaryStringToHex(rData(11).bit7 & rData(11).bit6 & rData(11).bit5 & rData(11).bit4 & rData(11).bit3 & rData(11).bit2 & rData(11).bit1 & rData(11).bit0)
                 mdata.dReg0B(7) = rData(11).bit7
                 mdata.dReg0B(6) = rData(11).bit6
                 mdata.dReg0B(5) = rData(11).bit5
@@ -274,7 +274,7 @@ Partial Public Class Form1
                 mdata.dReg0B(1) = rData(11).bit1
                 mdata.dReg0B(0) = rData(11).bit0
                 ' The pixel count is (register 12 bits 4 to 0) * 256 + register 11.
-                high = BinaryToHex1("000" & rData(12).bit4 & rData(12).bit3 & rData(12).bit2 & rData(12).bit1 & rData(12).bit0)
+                high = BinaryStringToHex("000" & rData(12).bit4 & rData(12).bit3 & rData(12).bit2 & rData(12).bit1 & rData(12).bit0)
                 txt_Pixel.Text = CDbl(high) * 256 + CDbl(low)
                 mdata.dReg0C(4) = rData(12).bit4
                 mdata.dReg0C(3) = rData(12).bit3
@@ -283,7 +283,7 @@ Partial Public Class Form1
                 mdata.dReg0C(0) = rData(12).bit0
 
             Case Is = 14 'Register D,E
-                low = BinaryToHex1(rData(13).bit7 & rData(13).bit6 & rData(13).bit5 & rData(13).bit4 & rData(13).bit3 & rData(13).bit2 & rData(13).bit1 & rData(13).bit0)
+                low = BinaryStringToHex(rData(13).bit7 & rData(13).bit6 & rData(13).bit5 & rData(13).bit4 & rData(13).bit3 & rData(13).bit2 & rData(13).bit1 & rData(13).bit0)
                 mdata.dReg0D(7) = rData(13).bit7
                 mdata.dReg0D(6) = rData(13).bit6
                 mdata.dReg0D(5) = rData(13).bit5
@@ -294,7 +294,7 @@ Partial Public Class Form1
                 mdata.dReg0D(0) = rData(13).bit0
                 ' Only the lower four bits of register 14 are used, so the line count spans 12
                 ' bits, with register 13 as the low byte.
-                high = BinaryToHex1("0000" & rData(14).bit3 & rData(14).bit2 & rData(14).bit1 & rData(14).bit0)
+                high = BinaryStringToHex("0000" & rData(14).bit3 & rData(14).bit2 & rData(14).bit1 & rData(14).bit0)
                 txt_Lines.Text = CDbl(high) * 256 + CDbl(low)
                 mdata.dReg0E(3) = rData(14).bit3
                 mdata.dReg0E(2) = rData(14).bit2
@@ -302,7 +302,7 @@ Partial Public Class Form1
                 mdata.dReg0E(0) = rData(14).bit0
 
             Case Is = 16 'Register 10,F
-                low = BinaryToHex1(rData(15).bit7 & rData(15).bit6 & rData(15).bit5 & rData(15).bit4 & rData(15).bit3 & rData(15).bit2 & rData(15).bit1 & rData(15).bit0)
+                low = BinaryStringToHex(rData(15).bit7 & rData(15).bit6 & rData(15).bit5 & rData(15).bit4 & rData(15).bit3 & rData(15).bit2 & rData(15).bit1 & rData(15).bit0)
                 mdata.dReg0F(7) = rData(15).bit7
                 mdata.dReg0F(6) = rData(15).bit6
                 mdata.dReg0F(5) = rData(15).bit5
@@ -312,7 +312,7 @@ Partial Public Class Form1
                 mdata.dReg0F(1) = rData(15).bit1
                 mdata.dReg0F(0) = rData(15).bit0
                 ' The input line count is (register 16 bits 3 to 0) * 256 + register 15.
-                high = BinaryToHex1("0000" & rData(16).bit3 & rData(16).bit2 & rData(16).bit1 & rData(16).bit0)
+                high = BinaryStringToHex("0000" & rData(16).bit3 & rData(16).bit2 & rData(16).bit1 & rData(16).bit0)
                 txt_InputLines.Text = CDbl(high) * 256 + CDbl(low)
                 mdata.dReg10(3) = rData(16).bit3
                 mdata.dReg10(2) = rData(16).bit2
@@ -320,7 +320,7 @@ Partial Public Class Form1
                 mdata.dReg10(0) = rData(16).bit0
 
             Case Is = 18 'Register 12,11
-                low = BinaryToHex1(rData(17).bit7 & rData(17).bit6 & rData(17).bit5 & rData(17).bit4 & rData(17).bit3 & rData(17).bit2 & rData(17).bit1 & rData(17).bit0)
+                low = BinaryStringToHex(rData(17).bit7 & rData(17).bit6 & rData(17).bit5 & rData(17).bit4 & rData(17).bit3 & rData(17).bit2 & rData(17).bit1 & rData(17).bit0)
                 mdata.dReg11(7) = rData(17).bit7
                 mdata.dReg11(6) = rData(17).bit6
                 mdata.dReg11(5) = rData(17).bit5
@@ -330,7 +330,7 @@ Partial Public Class Form1
                 mdata.dReg11(1) = rData(17).bit1
                 mdata.dReg11(0) = rData(17).bit0
                 ' The top-of-frame offset is (register 18 bits 3 to 0) * 256 + register 17.
-                high = BinaryToHex1("0000" & rData(18).bit3 & rData(18).bit2 & rData(18).bit1 & rData(18).bit0)
+                high = BinaryStringToHex("0000" & rData(18).bit3 & rData(18).bit2 & rData(18).bit1 & rData(18).bit0)
                 txt_TOFOffset.Text = CDbl(high) * 256 + CDbl(low)
                 mdata.dReg12(3) = rData(18).bit3
                 mdata.dReg12(2) = rData(18).bit2
@@ -339,7 +339,7 @@ Partial Public Class Form1
 
             Case Is = 19 'Register 13
                 ' This charge-pump field is five bits wide, bits 4 to 0 of register 19.
-                numICP1.Text = BinaryToHex1("000" & rData(19).bit4 & rData(19).bit3 & rData(19).bit2 & rData(19).bit1 & rData(19).bit0)
+                numICP1.Text = BinaryStringToHex("000" & rData(19).bit4 & rData(19).bit3 & rData(19).bit2 & rData(19).bit1 & rData(19).bit0)
                 mdata.dReg13(4) = rData(19).bit4
                 mdata.dReg13(3) = rData(19).bit3
                 mdata.dReg13(2) = rData(19).bit2
@@ -349,12 +349,12 @@ Partial Public Class Form1
             Case Is = 20 'Register 14
                 ' Register 20 holds two 4-bit charge-pump fields. The upper nibble goes to numICP2
                 ' and the lower nibble to numICP3.
-                numICP2.Text = BinaryToHex1("0000" & rData(20).bit7 & rData(20).bit6 & rData(20).bit5 & rData(20).bit4)
+                numICP2.Text = BinaryStringToHex("0000" & rData(20).bit7 & rData(20).bit6 & rData(20).bit5 & rData(20).bit4)
                 mdata.dReg14(7) = rData(20).bit7
                 mdata.dReg14(6) = rData(20).bit6
                 mdata.dReg14(5) = rData(20).bit5
                 mdata.dReg14(4) = rData(20).bit4
-                numICP3.Text = BinaryToHex1("0000" & rData(20).bit3 & rData(20).bit2 & rData(20).bit1 & rData(20).bit0)
+                numICP3.Text = BinaryStringToHex("0000" & rData(20).bit3 & rData(20).bit2 & rData(20).bit1 & rData(20).bit0)
                 mdata.dReg14(3) = rData(20).bit3
                 mdata.dReg14(2) = rData(20).bit2
                 mdata.dReg14(1) = rData(20).bit1
@@ -365,11 +365,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shows the TOFarray entry at index2, index1 in the count reset box. It overwrites any value
-    ''' UpdateGUI placed there from registers 9 and 10.
+    ''' Shows the TOFarray entry at outputRateClass, inputRateClass in the count reset box. It
+    ''' overwrites any value UpdateGUI placed there from registers 9 and 10.
     ''' </summary>
     Private Sub update_countReset()
-        txt_CountReset.Text = TOFarray(index2, index1)
+        txt_CountReset.Text = TOFarray(outputRateClass, inputRateClass)
     End Sub
 
 End Class

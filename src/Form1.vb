@@ -117,7 +117,7 @@ Partial Public Class Form1
     ''' array version: "10100011" returns &amp;HA3. The string needs at least eight characters, and
     ''' only the first eight are read.
     ''' </summary>
-    Public Function BinaryToHex1(ByVal binaryValue As String) As Byte
+    Public Function BinaryStringToHex(ByVal binaryValue As String) As Byte
 
         Dim High As String
         Dim Low As String
