@@ -11,7 +11,7 @@ Partial Public Class Form1
         ' item shifts every case after it, along with the checks for 23 and 24 below and in
         ' cmbOutputVideo_SelectedIndexChanged.
         Select Case cmbInputVideo.SelectedIndex
-            Case 0  '480I DVD
+            Case 0  'NTSC/525I
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -20,7 +20,7 @@ Partial Public Class Form1
                 mdata.dReg1C(5) = 0
                 'set pll mode
                 inputRateClass = 3
-            Case 1  '576I DVD
+            Case 1  'PAL/625I
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -30,7 +30,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 2
 
-            Case 2      '483P59.94 DVD
+            Case 2  '525P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -40,7 +40,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 6
 
-            Case 3      '576P50/50 DVD
+            Case 3  '625P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -50,7 +50,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 5
 
-            Case 4      '720P50 DTV
+            Case 4  '1280x720/60/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -60,7 +60,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 7
 
-            Case 5  '720P59.94 DTV
+            Case 5  '1280x720/59.94/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 ' Cases 5, 8, 13, 16 and 19 (the 59.94 and 29.97 Hz inputs) use a divide of 2 with
@@ -73,7 +73,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 6
 
-            Case 6  '720P60 DTV
+            Case 6  '1280x720/50/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -83,7 +83,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 5
 
-            Case 7  '1080I25 DTV
+            Case 7  '1280x720/30/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -93,7 +93,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 4
 
-            Case 8      '1080I29.97 DTV
+            Case 8  '1280x720/29.97/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 2
@@ -103,7 +103,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 3
 
-            Case 9  '1080I30 DTV
+            Case 9  '1280x720/25/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -113,7 +113,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 2
 
-            Case 10  '1080I50 DTV
+            Case 10  '1280x720/24/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -123,7 +123,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 1
 
-            Case 11  '1080I59.94 DTV
+            Case 11  '1280x720/23.98/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 0
@@ -133,7 +133,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 0
 
-            Case 12  '1035I60 DTV
+            Case 12  '1920x1080/60/I
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -143,7 +143,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 4
 
-            Case 13  '1035I59.94 DTV
+            Case 13  '1920x1080/59.94/I
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 2
@@ -153,7 +153,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 3
 
-            Case 14  '1035I50 DTV
+            Case 14  '1920x1080/50/I
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -163,7 +163,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 2
 
-            Case 15  '1080p24 Consumer
+            Case 15  '1920x1080/60/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -173,7 +173,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 7
 
-            Case 16  '1080p29.97 Consumer
+            Case 16  '1920x1080/59.94/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 2
@@ -183,7 +183,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 6
 
-            Case 17  '1080p30 Consumer
+            Case 17  '1920x1080/50/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -193,7 +193,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 5
 
-            Case 18  '1080p50 Consumer
+            Case 18  '1920x1080/30/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -203,7 +203,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 4
 
-            Case 19  '1080p59.94 Consumer
+            Case 19  '1920x1080/29.97/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 2
@@ -213,7 +213,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 3
 
-            Case 20  '1080p60 Consumer
+            Case 20  '1920x1080/25/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -223,7 +223,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 2
 
-            Case 21  '1080p60 Consumer
+            Case 21  '1920x1080/24/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -233,7 +233,7 @@ Partial Public Class Form1
                 'set pll mode
                 inputRateClass = 1
 
-            Case 22  '1080P59.95 Consumer
+            Case 22  '1920x1080/23.98/P
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 1
@@ -245,7 +245,7 @@ Partial Public Class Form1
             ' Cases 23 and 24 set neither inputRateClass nor mdata.dReg1C(5), so both keep whatever
             ' the previous selection left. Case 23 is the only one that sets dReg02(4) to 1, paired
             ' with rd_27Clock. Every other case pairs rd_HSync with 0.
-            Case 23     '27MHz 48000
+            Case 23  '27MHz clock
                 rd_27Clock.Checked = True
                 mdata.dReg02(4) = 1
                 txt_Divide.Text = 1
@@ -253,7 +253,7 @@ Partial Public Class Form1
                 txt_InputLines.Text = 4000
                 txt_CountReset.Text = 270
                 MsgBox("For 27MHz or 48KHz clock input, set Enable TOF Reset = 0 and click WRITE", MsgBoxStyle.Critical, Text)
-            Case 24    'DEMO BOARD
+            Case 24  '48kHz audio clock
                 rd_HSync.Checked = True
                 mdata.dReg02(4) = 0
                 txt_Divide.Text = 0
@@ -286,7 +286,7 @@ Partial Public Class Form1
         ' Case numbers follow the order of the items in cmbOutputVideo. Input cases 23 and 24
         ' select item 1 here.
         Select Case cmbOutputVideo.SelectedIndex
-            Case 0  '480i(59.94Hz) SD/C
+            Case 0  'NTSC/525I
                 ' Every case keeps the package radio button and dReg08 elements 3 and 2 in step.
                 ' rd_7425 goes with 0,0, rd_7425A with 0,1, rd_148 with 1,0 and rd_148A with 1,1.
                 rd_7425A.Checked = True 'LQFP(V)- 548-00072-42
@@ -300,9 +300,10 @@ Partial Public Class Form1
                 txt_Pixel.Text = 1716
                 txt_Lines.Text = 525
                 ' outputRateClass, like inputRateClass, takes values 0 to 7 and is shared by several
-                ' formats, for example 3 for 480i, 720p(119.88Hz), 1080i(59.94Hz) and 1080p(59.94Hz).
+                ' formats, for example 3 for NTSC/525I, 1280x720/29.97/P, 1920x1080/59.94/I and
+                ' 1920x1080/29.97/P.
                 outputRateClass = 3
-            Case 1  '576i(50Hz) SD/C
+            Case 1  'PAL/625I
                 rd_7425.Checked = True 'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -313,7 +314,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 1728
                 txt_Lines.Text = 625
                 outputRateClass = 2
-            Case 2  '483p(59.94Hz) SD/C
+            Case 2  '525P
                 rd_7425A.Checked = True  'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -324,7 +325,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 858
                 txt_Lines.Text = 525
                 outputRateClass = 6
-            Case 3  '576p(50Hz) SD/C
+            Case 3  '625P
                 rd_7425.Checked = True   'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -335,7 +336,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 864
                 txt_Lines.Text = 625
                 outputRateClass = 5
-            Case 4  '720p(50Hz) HD-C
+            Case 4  '1280x720/60/P
                 rd_7425.Checked = True    'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -346,7 +347,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 1650
                 txt_Lines.Text = 750
                 outputRateClass = 7
-            Case 5  '720p(59.94Hz) HD-C
+            Case 5  '1280x720/59.94/P
                 rd_7425A.Checked = True   'LQFP(V)- 548-00072-42
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -357,7 +358,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 1650
                 txt_Lines.Text = 750
                 outputRateClass = 6
-            Case 6  '720p(60Hz) HD-C
+            Case 6  '1280x720/50/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -368,7 +369,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 1980
                 txt_Lines.Text = 750
                 outputRateClass = 5
-            Case 7  '720p(100Hz) HD-C
+            Case 7  '1280x720/30/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -379,7 +380,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 3300
                 txt_Lines.Text = 750
                 outputRateClass = 4
-            Case 8  '720p(119.88Hz) HD-C
+            Case 8  '1280x720/29.97/P
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -390,7 +391,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 3300
                 txt_Lines.Text = 750
                 outputRateClass = 3
-            Case 9  '720p(120Hz) HD-C
+            Case 9  '1280x720/25/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -401,7 +402,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 3960
                 txt_Lines.Text = 750
                 outputRateClass = 2
-            Case 10  '720p(240Hz) HD-C
+            Case 10  '1280x720/24/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -412,7 +413,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 4125
                 txt_Lines.Text = 750
                 outputRateClass = 1
-            Case 11  '720p(239.76Hz) HD-C
+            Case 11  '1280x720/23.98/P
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -423,7 +424,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 4125
                 txt_Lines.Text = 750
                 outputRateClass = 0
-            Case 12    '1080i(60Hz) HD-C
+            Case 12  '1920x1080/60/I
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -434,7 +435,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 4
-            Case 13 '1080i(59.94Hz) HD-C
+            Case 13  '1920x1080/59.94/I
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -445,7 +446,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 3
-            Case 14 '1080i(50Hz) HD-C
+            Case 14  '1920x1080/50/I
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -456,7 +457,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
                 outputRateClass = 2
-            Case 15 '1080p(23.976Hz) HD-C
+            Case 15  '1920x1080/60/P
                 rd_148.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -467,7 +468,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 7
-            Case 16 '1080p(29.97Hz) HD-C
+            Case 16  '1920x1080/59.94/P
                 rd_148A.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -478,7 +479,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 6
-            Case 17 '1080p(30Hz) HD-C
+            Case 17  '1920x1080/50/P
                 rd_148.Checked = True
                 mdata.dReg08(3) = 1                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -489,7 +490,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
                 outputRateClass = 5
-            Case 18 '1080p(50Hz) HD-C
+            Case 18  '1920x1080/30/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -500,7 +501,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 4
-            Case 19 '1080p(59.94Hz) HD-C
+            Case 19  '1920x1080/29.97/P
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
@@ -511,7 +512,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2200
                 txt_Lines.Text = 1125
                 outputRateClass = 3
-            Case 20 '1080p(60Hz) HD-C
+            Case 20  '1920x1080/25/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -522,7 +523,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2640
                 txt_Lines.Text = 1125
                 outputRateClass = 2
-            Case 21 '1080p(100Hz) HD-C
+            Case 21  '1920x1080/24/P
                 rd_7425.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 0
@@ -533,7 +534,7 @@ Partial Public Class Form1
                 txt_Pixel.Text = 2750
                 txt_Lines.Text = 1125
                 outputRateClass = 1
-            Case 22 '1080p(119.88Hz) HD-C
+            Case 22  '1920x1080/23.98/P
                 rd_7425A.Checked = True
                 mdata.dReg08(3) = 0                        'set LLFP type
                 mdata.dReg08(2) = 1
