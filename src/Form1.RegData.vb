@@ -43,17 +43,14 @@ Partial Public Class Form1
     Private Sub btnWriteAll_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnWriteAll.MouseEnter
         ' Shows the keyboard shortcut for this button on hover.
         ToolTip1.SetToolTip(btnWriteAll, "CTRL + W")
-        ToolTip1.GetToolTip(btnWriteAll)
     End Sub
 
     Private Sub btnReadAll_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnReadAll.MouseEnter
         ToolTip2.SetToolTip(btnReadAll, "CTRL + R")
-        ToolTip2.GetToolTip(btnReadAll)
     End Sub
 
     Private Sub btnTOF_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTOF.MouseEnter
         ToolTip3.SetToolTip(btnTOF, "CTRL + T")
-        ToolTip3.GetToolTip(btnTOF)
     End Sub
 
 End Class
